@@ -178,7 +178,7 @@ Public Class cl_localDbOper
         Dim index As Integer = 0
         Dim isHit As Boolean = False
         For index = 0 To _ROOTDATA.rp_mailAdrrMasData.GetUpperBound(1)
-            If CType(_ROOTDATA.rp_mailAdrrMasData(cl_rootData.e_mailAdrrMasCol.c_popServerFlg, index), Boolean) Then
+            If CType(_ROOTDATA.rp_mailAdrrMasData(cl_rootData.e_mailAdrrMasCol.c_受信用メールフラグ, index), Boolean) Then
                 isHit = True
                 Exit For
             End If

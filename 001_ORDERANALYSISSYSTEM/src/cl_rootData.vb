@@ -141,6 +141,7 @@ Public Class cl_rootData
         c_enbTimeStart
         c_enbTimeEnd
         c_rectur
+        c_cupoCont
     End Enum
     Public rp_couponMasDataDic As Dictionary(Of String, String)
 

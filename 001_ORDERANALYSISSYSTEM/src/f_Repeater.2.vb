@@ -74,7 +74,7 @@ Partial Public Class f_Repeater
         Dim tmp_lis As New List(Of DataGridViewColumn)
         Select Case colType
 
-            Case f_Repeater.e_dgDispType.基礎データ
+            Case f_Repeater.e_dgDispType.簡易表示
 
                 ' _dgMode and ReadOnly are set together and must stay in step. Base figures are
                 ' editable here.
@@ -111,7 +111,7 @@ Partial Public Class f_Repeater
                 tmp_col.Width = 670
                 dg_data.Columns.Add(tmp_col)
 
-            Case f_Repeater.e_dgDispType.分析結果
+            Case f_Repeater.e_dgDispType.詳細表示
 
                 ' The results view is display-only, so the grid is made read-only.
                 _dgMode = e_dgDispMode.Disp

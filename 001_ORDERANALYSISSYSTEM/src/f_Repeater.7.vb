@@ -84,6 +84,10 @@ Partial Public Class f_Repeater
         簡易表示
         詳細表示
     End Enum
+    Enum e_dgDispMode
+        Disp = 0
+        Edit = 1
+    End Enum
     Enum e_dgDateCol_dit
         集計期間
         リピート率

@@ -103,16 +103,16 @@ Public Class f_funcManag
 
             wRow.Cells(0).Value = cb_addFuncSelect.SelectedItem.ToString
             wRow.Cells(1).Value = (String.Format("{0:#,##0} 円", _
-                                                 _rootData.rp_funcMasData(cl_rootData.e_funcMasCol.c_mensyuPlan, _
+                                                 _rootData.rp_funcMasData(cl_rootData.e_funcMasCol.c_monthlyCost, _
                                                                           _rootData.rp_funcMasDataDic(wFuncCode))))
             wRow.Cells(2).Value = wMonth
             wRow.Cells(3).Value = "ヶ月"
             wRow.Cells(4).Value = (String.Format("{0:#,##0} 円", _
-                                                CType(_rootData.rp_funcMasData(cl_rootData.e_funcMasCol.c_mensyuPlan, _
+                                                CType(_rootData.rp_funcMasData(cl_rootData.e_funcMasCol.c_monthlyCost, _
                                                                                _rootData.rp_funcMasDataDic(wFuncCode)), _
                                                       Integer) * wMonth))
 
-            wSumPlice += (CType(_rootData.rp_funcMasData(cl_rootData.e_funcMasCol.c_mensyuPlan, _
+            wSumPlice += (CType(_rootData.rp_funcMasData(cl_rootData.e_funcMasCol.c_monthlyCost, _
                                                          _rootData.rp_funcMasDataDic(wFuncCode)), _
                               Integer) * wMonth)
 
@@ -125,16 +125,16 @@ Public Class f_funcManag
 
                 wRow.Cells(0).Value = "初期費用"
                 wRow.Cells(1).Value = (String.Format("{0:#,##0} 円", _
-                                                     _rootData.rp_funcMasData(cl_rootData.e_funcMasCol.c_initialCost, _
+                                                     _rootData.rp_funcMasData(cl_rootData.e_funcMasCol.c_iniCost, _
                                                                               _rootData.rp_funcMasDataDic(wFuncCode))))
                 wRow.Cells(2).Value = 1
                 wRow.Cells(3).Value = "式"
                 wRow.Cells(4).Value = (String.Format("{0:#,##0} 円", _
-                                                    CType(_rootData.rp_funcMasData(cl_rootData.e_funcMasCol.c_initialCost, _
+                                                    CType(_rootData.rp_funcMasData(cl_rootData.e_funcMasCol.c_iniCost, _
                                                                                    _rootData.rp_funcMasDataDic(wFuncCode)), _
                                                           Integer)))
 
-                wSumPlice += (CType(_rootData.rp_funcMasData(cl_rootData.e_funcMasCol.c_initialCost, _
+                wSumPlice += (CType(_rootData.rp_funcMasData(cl_rootData.e_funcMasCol.c_iniCost, _
                                                              _rootData.rp_funcMasDataDic(wFuncCode)), _
                                     Integer))
 
@@ -150,11 +150,11 @@ Public Class f_funcManag
                 wRow.Cells(1).Value = ("-")
                 wRow.Cells(2).Value = ("-")
                 wRow.Cells(3).Value = ("-")
-                wRow.Cells(4).Value = (-1 * CType(_rootData.rp_couponMasData(cl_rootData.e_coupMasTab.c_downPlice, _
+                wRow.Cells(4).Value = (-1 * CType(_rootData.rp_couponMasData(cl_rootData.e_couponMasCol.c_disCountPlice, _
                                                                                _rootData.rp_couponMasDataDic(useKuponCode)), _
                                                   Integer))
 
-                wSumPlice -= (CType(_rootData.rp_couponMasData(cl_rootData.e_coupMasTab.c_downPlice, _
+                wSumPlice -= (CType(_rootData.rp_couponMasData(cl_rootData.e_couponMasCol.c_disCountPlice, _
                                                                 _rootData.rp_couponMasDataDic(useKuponCode)), _
                                                       Integer))
 
@@ -171,7 +171,7 @@ Public Class f_funcManag
                 wRow.Cells(2).Value = ("-")
                 wRow.Cells(3).Value = ("-")
                 wRow.Cells(4).Value = ("-")
-                wSumPlice = CType(_rootData.rp_couponMasData(cl_rootData.e_coupMasTab.c_sitei, _
+                wSumPlice = CType(_rootData.rp_couponMasData(cl_rootData.e_couponMasCol.c_setPlice, _
                                                              _rootData.rp_couponMasDataDic(useKuponCode)), _
                                   Integer)
 
@@ -183,14 +183,14 @@ Public Class f_funcManag
                 wRow.CreateCells(dg_reding)
                 wRow.Height = .RowTemplate.Height
 
-                wRow.Cells(0).Value = (_rootData.rp_couponMasData(cl_rootData.e_coupMasTab.c_persent, _
+                wRow.Cells(0).Value = (_rootData.rp_couponMasData(cl_rootData.e_couponMasCol.c_PercentPlice, _
                                                                   _rootData.rp_couponMasDataDic(useKuponCode)) & _
                                        "％OFFクーポン適用")
                 wRow.Cells(1).Value = ("-")
                 wRow.Cells(2).Value = ("-")
                 wRow.Cells(3).Value = ("-")
                 wRow.Cells(4).Value = ("-")
-                wSumPlice = (hs_math.ToRoundUp(wSumPlice * ((100 - CType(_rootData.rp_couponMasData(cl_rootData.e_coupMasTab.c_persent, _
+                wSumPlice = (hs_math.ToRoundUp(wSumPlice * ((100 - CType(_rootData.rp_couponMasData(cl_rootData.e_couponMasCol.c_PercentPlice, _
                                                                                          _rootData.rp_couponMasDataDic(useKuponCode)), Integer)) / 100), 0))
 
                 rowList.Add(wRow)
@@ -227,27 +227,27 @@ Public Class f_funcManag
 
         If _rootData.rp_couponMasDataDic.ContainsKey(tb_kupon.Text) = True Then
             tb_kupon.Enabled = False
-            la_kuponCont.Text = _rootData.rp_couponMasData(cl_rootData.e_coupMasTab.c_cupoCont, _
+            la_kuponCont.Text = _rootData.rp_couponMasData(cl_rootData.e_couponMasCol.c_cupoCont, _
                                                            _rootData.rp_couponMasDataDic(tb_kupon.Text))
 
-            useKuponCode = _rootData.rp_couponMasData(cl_rootData.e_coupMasTab.c_cupoCode, _
+            useKuponCode = _rootData.rp_couponMasData(cl_rootData.e_couponMasCol.c_couponCode, _
                                                       _rootData.rp_couponMasDataDic(tb_kupon.Text))
-            If _rootData.rp_couponMasData(cl_rootData.e_coupMasTab.c_downPlice, _
+            If _rootData.rp_couponMasData(cl_rootData.e_couponMasCol.c_disCountPlice, _
                                           _rootData.rp_couponMasDataDic(tb_kupon.Text)) <> "" Then
-                _downPlice = _rootData.rp_couponMasData(cl_rootData.e_coupMasTab.c_downPlice, _
+                _downPlice = _rootData.rp_couponMasData(cl_rootData.e_couponMasCol.c_disCountPlice, _
                                                         _rootData.rp_couponMasDataDic(tb_kupon.Text))
             End If
 
-            If _rootData.rp_couponMasData(cl_rootData.e_coupMasTab.c_sitei, _
+            If _rootData.rp_couponMasData(cl_rootData.e_couponMasCol.c_setPlice, _
                                           _rootData.rp_couponMasDataDic(tb_kupon.Text)) <> "" Then
-                _siteiPlice = _rootData.rp_couponMasData(cl_rootData.e_coupMasTab.c_sitei, _
+                _siteiPlice = _rootData.rp_couponMasData(cl_rootData.e_couponMasCol.c_setPlice, _
                                                         _rootData.rp_couponMasDataDic(tb_kupon.Text))
             End If
 
-            If _rootData.rp_couponMasData(cl_rootData.e_coupMasTab.c_persent, _
+            If _rootData.rp_couponMasData(cl_rootData.e_couponMasCol.c_PercentPlice, _
                                           _rootData.rp_couponMasDataDic(tb_kupon.Text)) <> "" Then
-                _persentDown = _rootData.rp_couponMasData(cl_rootData.e_coupMasTab.c_persent, _
-                                                        _rootData.rp_couponMasDataDic(tb_kupon.Text)) = ""
+                _persentDown = _rootData.rp_couponMasData(cl_rootData.e_couponMasCol.c_PercentPlice, _
+                                                        _rootData.rp_couponMasDataDic(tb_kupon.Text))
             End If
 
         End If

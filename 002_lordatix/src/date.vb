@@ -404,7 +404,7 @@ Public Class hs_day
     Public Shared Function delTime(ByVal d As DateTime) As DateTime
         ' Returns midnight of the same day; hours, minutes, seconds and milliseconds are all
         ' dropped.
-        Return CDate(Year(d) & "年" & Month(d) & "月" & Day(d) & "日")
+        Return CDate(Year(d) & "年" & Month(d) & "月" & DateAndTime.Day(d) & "日")
     End Function
     ''' <summary>
     ''' 先月末日 翌月1日
@@ -449,6 +449,24 @@ Public Class hs_day
         dr(1) = DateAdd(DateInterval.Minute, -1, CDate(Year(d2) & "年" & Month(d2) & "月"))
         dr(0) = CDate(dr(0).ToString("f"))
         dr(1) = CDate(dr(1).ToString("f"))
+        Return dr
+    End Function
+    ''' <summary>
+    ''' その日の0時0分 その日の23時59分
+    ''' </summary>
+    Public Shared Function getDayStartEndBySmallDateTime(ByVal d As DateTime) As DateTime()
+        Dim dr As DateTime() = New DateTime(1) {}
+        dr(0) = d.Date
+        dr(1) = d.Date.AddDays(1).AddMinutes(-1)
+        Return dr
+    End Function
+    ''' <summary>
+    ''' その年の1月1日0時0分 12月31日23時59分
+    ''' </summary>
+    Public Shared Function getYearStartEndBySmallDateTime(ByVal d As DateTime) As DateTime()
+        Dim dr As DateTime() = New DateTime(1) {}
+        dr(0) = New DateTime(d.Year, 1, 1)
+        dr(1) = dr(0).AddYears(1).AddMinutes(-1)
         Return dr
     End Function
     ''' <summary>

@@ -8,7 +8,7 @@ Public Class hs_getGloTime
     ''' <remarks></remarks>
     Public Shared Function DoSocketNTPTime() As Date
         '時刻設定リクエストサーバに送信
-        Dim ntpServer As String = "130.69.251.23" '名古屋大学時間協力研究センタ
+        Dim ntpServer As String = If(System.Configuration.ConfigurationManager.AppSettings("ntpServer"), "130.69.251.23") '名古屋大学時間協力研究センタ (.config の appSettings ntpServer で変更可)
 
         'Encoding用のオブジェクトを作成
         Dim enc As System.Text.Encoding =

@@ -13,6 +13,9 @@ Partial Public Class hs_webBrowser
     Inherits WebBrowser
     Private done As Boolean
     Private timeout As TimeSpan
+    Public Sub New(ByVal timeoutSec As Integer)
+        Me.timeout = TimeSpan.FromSeconds(timeoutSec)
+    End Sub
     '' ドキュメント読み込み完了イベントをNavigateAndWaitで利
     Protected Overrides Sub OnDocumentCompleted( _
             ByVal e As WebBrowserDocumentCompletedEventArgs)

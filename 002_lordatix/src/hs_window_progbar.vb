@@ -6,7 +6,7 @@ Imports Microsoft.Win32
 ''' <summary>
 ''' Borderless window centred on screen, with the bar in the top half and the text below it.
 ''' </summary>
-Public Class hs_window_progbar0
+Public Class hs_window_progbar
     Public f As New Form
     Public label As New Label
     Public progber As New ProgressBar
