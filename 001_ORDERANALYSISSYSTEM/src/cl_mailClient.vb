@@ -129,7 +129,7 @@ Public Class cl_mailClient
     Public Sub stopGetOrderMailAnaly()
         getOrderMailAnalyStop = True
         Dim lodMsg As String = "メール解析処理を停止中です。しばらくお待ちください。"
-        Dim gifImage As Image = Image.FromFile(IO.Directory.GetCurrentDirectory + "\gif-load.gif")
+        Dim gifImage As Image = Image.FromFile(IO.Path.Combine(IO.Directory.GetCurrentDirectory, "gif-load.gif"))
         Dim progBar As New lordatix.hs_lodeing3(gifImage, _mainForm, lodMsg)
         progBar.showWindow()
         ' This waits until the running loop finishes its current pass, including any analysis
