@@ -6,10 +6,14 @@ here=$(cd "$(dirname "$0")/.." && pwd)
 bash "$here/scripts/setup.sh"
 cd "$here"
 dotnet build tests/Tests.vbproj -nologo -v q -clp:ErrorsOnly
-runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+# the runner goes beside the tests and takes their config: the program's settings are read from
+# the entry program's .config under Mono
+out=tests/bin/Debug/net48
+cp "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/* "$out/"
+cp "$out/Tests.dll.config" "$out/xunit.console.exe.config"
 export LANG=ja_JP.UTF-8 TZ=Asia/Tokyo MONO_IOMAP=all
 rc=0
-xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" tests/bin/Debug/net48/Tests.dll -noshadow -parallel none -xml tests/bin/results.xml || rc=$?
+xvfb-run -a -s "-screen 0 1280x1024x24" mono "$out/xunit.console.exe" "$out/Tests.dll" -noappdomain -parallel none -xml tests/bin/results.xml || rc=$?
 python3 - "$here/tests/bin/results.xml" <<'PY' || true
 import sys, xml.etree.ElementTree as E
 a = E.parse(sys.argv[1]).getroot().find('assembly')

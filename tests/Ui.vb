@@ -1,0 +1,69 @@
+Imports System.Threading
+
+''' <summary>
+''' Runs a test body on its own STA thread and answers the program's modal dialogs: message
+''' boxes (their texts are kept) and forms shown with ShowDialog (a handler per form type).
+''' </summary>
+Public Class Ui
+    Implements IDisposable
+
+    Public ReadOnly Messages As New List(Of String)
+    Public MsgAnswer As DialogResult = DialogResult.OK
+    Public ReadOnly Handlers As New Dictionary(Of String, Action(Of Form))
+    Private ReadOnly _handled As New HashSet(Of Form)
+    Private WithEvents _timer As New System.Windows.Forms.Timer With {.Interval = 100}
+
+    Public Sub New()
+        _timer.Start()
+    End Sub
+
+    Public Shared Sub Run(ByVal body As Action(Of Ui))
+        Dim err As Exception = Nothing
+        Dim th As New Thread(Sub()
+                                 Try
+                                     Using u As New Ui
+                                         body(u)
+                                     End Using
+                                 Catch ex As Exception
+                                     err = ex
+                                 End Try
+                             End Sub)
+        th.SetApartmentState(ApartmentState.STA)
+        th.Start()
+        If Not th.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("UI test did not finish")
+        If err IsNot Nothing Then Throw New Exception(err.Message, err)
+    End Sub
+
+    ''' <summary>Pumps messages until cond is true (or the time runs out).</summary>
+    Public Shared Function WaitFor(ByVal cond As Func(Of Boolean), Optional ByVal seconds As Integer = 30) As Boolean
+        Dim until = Now.AddSeconds(seconds)
+        While Now < until
+            If cond() Then Return True
+            Application.DoEvents()
+            Thread.Sleep(50)
+        End While
+        Return cond()
+    End Function
+
+    Public Shared Function OpenForm(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible)
+    End Function
+
+    Private Sub _timer_Tick(sender As Object, e As EventArgs) Handles _timer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            If Not f.Visible OrElse _handled.Contains(f) Then Continue For
+            If f.GetType.Name = "MessageBoxForm" Then
+                _handled.Add(f)
+                Messages.Add(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                f.DialogResult = MsgAnswer
+            ElseIf Handlers.ContainsKey(f.GetType.Name) Then
+                _handled.Add(f)
+                Handlers(f.GetType.Name)(f)
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _timer.Dispose()
+    End Sub
+End Class
