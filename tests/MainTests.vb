@@ -36,6 +36,89 @@ Public Class MainTests
         Assert.Equal(8, CountColumns("t_注文情報"))
     End Sub
 
+    <Fact>
+    Public Sub J2_log_viewer_shows_the_days_log()
+        ' the program's own log path (c:\ECAdviserSetting\log\ + \ + yyyyMMdd)
+        Dim logFile = Function(d As Date) "c:\ECAdviserSetting\log\" & "\" & hs_day.cnvDayToSir(d)
+        For Each d In {Today, Today.AddDays(-1)}
+            If IO.File.Exists(logFile(d)) Then IO.File.Delete(logFile(d))
+        Next
+        Ui.Run(Sub(u)
+                   Dim m = StartMain()
+                   m.cli_logOper.inputLog("12:00: メールの解析に失敗しました。")
+                   Assert.Equal("12:00: メールの解析に失敗しました。" & vbCrLf,
+                                IO.File.ReadAllText(logFile(Today), Text.Encoding.GetEncoding("shift_jis")))
+                   m.bt_decrDay.PerformClick()
+                   Assert.Equal(Today.AddDays(-1).ToString("D"), m.tb_logDay.Text)
+                   Assert.Equal("", m.tb_log.Text)
+                   m.bt_incrDay.PerformClick()
+                   Assert.Contains("メールの解析に失敗しました。", m.tb_log.Text)
+                   EndMain(m)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J13_data_management_lists_and_deletes_failed_mails()
+        Local("DELETE FROM t_取得失敗メール情報")
+        Local("INSERT INTO t_取得失敗メール情報 ( c_取得失敗メールコード,c_注文情報コード,c_受信日時,c_送信元,c_タイトル,c_本文,c_失敗理由 ) values ( '1','-1','2024/03/05 10:00:00','shop@example.jp','注文1','本文','店舗名取得失敗' )")
+        Local("INSERT INTO t_取得失敗メール情報 ( c_取得失敗メールコード,c_注文情報コード,c_受信日時,c_送信元,c_タイトル,c_本文,c_失敗理由 ) values ( '2','-1','2024/03/06 10:00:00','shop@example.jp','注文2','本文','商品部分取得失敗' )")
+        Ui.Run(Sub(u)
+                   Dim m = StartMain()
+                   m.bt_dbManag.PerformClick()
+                   Dim f = Ui.OpenForm(Of f_dbManag)()
+                   Assert.False(m.Visible)
+                   Assert.Equal(2, f.dg_nonGetMail.Rows.Count)
+                   Assert.Equal("商品部分取得失敗", f.dg_nonGetMail.Rows(1).Cells("c_失敗理由").Value)
+                   f.dg_nonGetMail.CurrentCell = f.dg_nonGetMail.Rows(1).Cells(0)
+                   u.MsgAnswer = DialogResult.Yes
+                   f.bt_delNonGetMail.PerformClick()
+                   Assert.Equal(1, f.dg_nonGetMail.Rows.Count)
+                   f.Close()
+                   Assert.True(m.Visible)
+                   EndMain(m)
+               End Sub)
+        Dim left = LocalRows("t_取得失敗メール情報", {"c_取得失敗メールコード"})
+        Assert.Equal(0, left.GetUpperBound(1))
+        Assert.Equal("1", left(0, 0))
+    End Sub
+
+    <Fact>
+    Public Sub J14_error_report_is_mailed_only_when_sent()
+        ClearMaildir("recipient@mail.example")
+        Ui.Run(Sub(u)
+                   u.Handlers("f_errDialog") = Sub(f) DirectCast(f, f_errDialog).bt_nonSend.PerformClick()
+                   cl_rootData.err(New InvalidOperationException("送らない例外"))
+                   u.Handlers("f_errDialog") = Sub(f)
+                                                   Dim d = DirectCast(f, f_errDialog)
+                                                   Assert.Contains("送る例外", d.la_errTex.Text)
+                                                   d.tb_msg.Text = "保存ボタンで発生"
+                                                   d.bt_send.PerformClick()
+                                               End Sub
+                   cl_rootData.err(New InvalidOperationException("送る例外"))
+               End Sub)
+        Assert.True(Ui.WaitFor(Function() Maildir("recipient@mail.example").Count > 0, 10))
+        Dim mails = Maildir("recipient@mail.example").Select(AddressOf MailText).ToList
+        Assert.Single(mails)
+        Assert.Contains("送る例外", mails(0))
+        Assert.Contains("保存ボタンで発生", mails(0))
+    End Sub
+
+    <Fact>
+    Public Sub J15_minimise_hides_and_the_tray_window_shows_again()
+        Ui.Run(Sub(u)
+                   Dim m = StartMain()
+                   m.bt_mini.PerformClick()
+                   Assert.False(m.Visible)
+                   m._serviceFrom.bt_showMain.PerformClick()
+                   Assert.True(m.Visible)
+                   ' closing without the end flag only hides the window
+                   m.Close()
+                   Assert.False(m.Visible)
+                   Assert.False(m.IsDisposed)
+                   EndMain(m)
+               End Sub)
+    End Sub
+
     Private Shared Function CountColumns(ByVal table As String) As Integer
         Using cn As New System.Data.SqlClient.SqlConnection(LocalDb)
             cn.Open()

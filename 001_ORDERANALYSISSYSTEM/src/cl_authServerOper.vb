@@ -79,7 +79,7 @@ Public Class cl_authServerOper
         Dim title, body, mailAdrr As String
         title = "【注文管理システム】メールアドレス認証のご案内"
 
-        body = String.Format(lordatix.hs_string.textIn(IO.Directory.GetCurrentDirectory & "\userAuthMail.txt", "shift_jis"), inputData(cl_rootData.e_userMasCol.c_satffName.ToString), "http://ordermail.example/auth.php?uc=" & userCode & "&ac=" & authCode)
+        body = String.Format(lordatix.hs_string.textIn(IO.Path.Combine(IO.Directory.GetCurrentDirectory, "userAuthMail.txt"), "shift_jis"), inputData(cl_rootData.e_userMasCol.c_satffName.ToString), "http://ordermail.example/auth.php?uc=" & userCode & "&ac=" & authCode)
         mailAdrr = inputData(cl_rootData.e_userMasCol.c_mailAdrr.ToString)
 
         Dim res As Integer = lordatix.hs_mail.sendMail(_ROOTDATA.rp_smtpSerVer, _ROOTDATA.rp_supportMailAderr, _ROOTDATA.rp_mailPass, _ROOTDATA.rp_supportMailAderr, mailAdrr, title, body, _ROOTDATA.rp_mailPort)

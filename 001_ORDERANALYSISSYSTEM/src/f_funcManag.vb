@@ -338,7 +338,7 @@ Public Class f_funcManag
 
         wFormBar = "【ECアドバイザー】ライセンスのご購入ありがとうございます"
 
-        Dim strVal As String = textIn(IO.Directory.GetCurrentDirectory & "\addFuncMail.txt", "shift_jis")
+        Dim strVal As String = textIn(IO.Path.Combine(IO.Directory.GetCurrentDirectory, "addFuncMail.txt"), "shift_jis")
 
         strVal = String.Format(strVal, _
                                _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_copoName.ToString) & "　" & _
