@@ -58,7 +58,9 @@ Public Class Ui
                 f.DialogResult = MsgAnswer
             ElseIf Handlers.ContainsKey(f.GetType.Name) Then
                 _handled.Add(f)
-                Handlers(f.GetType.Name)(f)
+                ' run from the message loop, not inside Tick, so dialogs it opens are answered too
+                Dim h = Handlers(f.GetType.Name)
+                f.BeginInvoke(Sub() h(f))
             End If
         Next
     End Sub

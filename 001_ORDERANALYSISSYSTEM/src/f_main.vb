@@ -294,17 +294,17 @@ Public Class f_main
     End Sub
 
     ''' <summary>
-    ''' Both handlers flip both buttons, which keeps them opposite only because the designer starts
-    ''' with login enabled and logout disabled, and only if logind and logoutd alternate.
+    ''' Each handler sets both buttons, so they stay opposite. (Reading Enabled to flip it fails while
+    ''' the modal login dialog has disabled this form.)
     ''' </summary>
     Private Sub cli_authServerOper_logind() Handles cli_authServerOper.logind
-        bt_login.Enabled = Not bt_login.Enabled
-        bt_logout.Enabled = Not bt_logout.Enabled
+        bt_login.Enabled = False
+        bt_logout.Enabled = True
     End Sub
 
     Private Sub cli_authServerOper_logoutd() Handles cli_authServerOper.logoutd
-        bt_login.Enabled = Not bt_login.Enabled
-        bt_logout.Enabled = Not bt_logout.Enabled
+        bt_login.Enabled = True
+        bt_logout.Enabled = False
     End Sub
 
     Private Sub bt_login_Click(sender As System.Object, e As System.EventArgs) Handles bt_login.Click
