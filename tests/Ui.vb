@@ -10,6 +10,7 @@ Public Class Ui
     Public ReadOnly Messages As New List(Of String)
     Public MsgAnswer As DialogResult = DialogResult.OK
     Public ReadOnly Handlers As New Dictionary(Of String, Action(Of Form))
+    Public HandlerError As Exception
     Private ReadOnly _handled As New HashSet(Of Form)
     Private WithEvents _timer As New System.Windows.Forms.Timer With {.Interval = 100}
 
@@ -23,6 +24,7 @@ Public Class Ui
                                  Try
                                      Using u As New Ui
                                          body(u)
+                                         If u.HandlerError IsNot Nothing Then Throw u.HandlerError
                                      End Using
                                  Catch ex As Exception
                                      err = ex
@@ -60,7 +62,14 @@ Public Class Ui
                 _handled.Add(f)
                 ' run from the message loop, not inside Tick, so dialogs it opens are answered too
                 Dim h = Handlers(f.GetType.Name)
-                f.BeginInvoke(Sub() h(f))
+                f.BeginInvoke(Sub()
+                                  Try
+                                      h(f)
+                                  Catch ex As Exception
+                                      HandlerError = ex
+                                      f.Close()
+                                  End Try
+                              End Sub)
             End If
         Next
     End Sub
