@@ -610,7 +610,7 @@ Partial Class f_appSetting
         '
         'C_POP_APOPフラグCheckBox
         '
-        Me.C_POP_APOPフラグCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.T_メールアドレスマスタBindingSource, "c_POP_APOPフラグ", True))
+        Me.C_POP_APOPフラグCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.T_メールアドレスマスタBindingSource, "c_POP_APOPフラグ", True))
         Me.C_POP_APOPフラグCheckBox.Location = New System.Drawing.Point(16, 38)
         Me.C_POP_APOPフラグCheckBox.Name = "C_POP_APOPフラグCheckBox"
         Me.C_POP_APOPフラグCheckBox.Size = New System.Drawing.Size(104, 24)
@@ -620,7 +620,7 @@ Partial Class f_appSetting
         '
         'C_POP_SSlフラグCheckBox
         '
-        Me.C_POP_SSlフラグCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.T_メールアドレスマスタBindingSource, "c_POP_SSlフラグ", True))
+        Me.C_POP_SSlフラグCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.T_メールアドレスマスタBindingSource, "c_POP_SSlフラグ", True))
         Me.C_POP_SSlフラグCheckBox.Location = New System.Drawing.Point(16, 16)
         Me.C_POP_SSlフラグCheckBox.Name = "C_POP_SSlフラグCheckBox"
         Me.C_POP_SSlフラグCheckBox.Size = New System.Drawing.Size(185, 24)
