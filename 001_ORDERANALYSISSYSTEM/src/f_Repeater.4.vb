@@ -421,7 +421,7 @@ Partial Public Class f_Repeater
             tmpRowC.CreateCells(dg_data)
             tmpRowC.Height = dg_data.RowTemplate.Height
             dgBt = New DataGridViewButtonCell
-            tmpRowC.Cells(0) = dgBt
+            tmpRowC.Cells.RemoveAt(0) : tmpRowC.Cells.Insert(0, dgBt)
             tmpRowC.Cells(0).Value = "■入力後ここをクリックして下さい■"
             tmpRowC.Cells(1).Value = ""
             tmpRowC.Cells(2).Value = ""

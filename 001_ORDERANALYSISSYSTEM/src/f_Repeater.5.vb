@@ -67,7 +67,7 @@ Partial Public Class f_Repeater
 
     Private Sub bt_calc_Click(sender As System.Object, e As System.EventArgs) Handles bt_calc.Click
 
-        SplitContainer3.Panel1Collapsed = True
+        SplitContainer3.Panel2Collapsed = False : SplitContainer3.Panel1Collapsed = True
         ' Adding the panel to GroupBox1 moves it there from its previous parent, because a control
         ' has only one parent.
         GroupBox1.Controls.Add(pn_sharedControl)
@@ -83,7 +83,7 @@ Partial Public Class f_Repeater
 
     Private Sub bt_ditCalc_Click(sender As System.Object, e As System.EventArgs) Handles bt_ditCalc.Click
 
-        SplitContainer3.Panel1Collapsed = True
+        SplitContainer3.Panel2Collapsed = False : SplitContainer3.Panel1Collapsed = True
         GroupBox1.Controls.Add(pn_sharedControl)
         pn_sharedControl.Location = New Point(18, 26)
         bt_chertArea.Enabled = True
@@ -107,7 +107,7 @@ Partial Public Class f_Repeater
     ''' month end, e.g. Jan 31 becomes Feb 28 or 29. A unit that matches none of the three leaves
     ''' the dates as they are but still reruns the calculation.
     ''' </summary>
-    Private Sub bt_incrDay_Click(sender As Object, e As EventArgs)
+    Private Sub bt_incrDay_Click(sender As Object, e As EventArgs) Handles bt_incrDay.Click
 
         ' This only proceeds after bt_ditCalc has run with cb_autoTarmSet checked.
         If Not Me.isAcseptMouseWheel Then Exit Sub
@@ -132,11 +132,11 @@ Partial Public Class f_Repeater
         End If
 
         ' The range is recalculated right away with the shifted dates.
-        bt_ditCalc.PerformClick()
+        bt_bunseki.PerformClick()
 
     End Sub
 
-    Private Sub bt_decrDay_Click(sender As Object, e As EventArgs)
+    Private Sub bt_decrDay_Click(sender As Object, e As EventArgs) Handles bt_decrDay.Click
 
         If Not Me.isAcseptMouseWheel Then Exit Sub
 
@@ -158,7 +158,7 @@ Partial Public Class f_Repeater
 
         End If
 
-        bt_ditCalc.PerformClick()
+        bt_bunseki.PerformClick()
 
     End Sub
 

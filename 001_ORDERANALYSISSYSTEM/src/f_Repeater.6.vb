@@ -427,7 +427,7 @@ Partial Public Class f_Repeater
     End Sub
 
     Private Sub bt_basicCalc_Click(sender As System.Object, e As System.EventArgs) Handles bt_basicCalc.Click
-        SplitContainer3.Panel2Collapsed = True
+        SplitContainer3.Panel1Collapsed = False : SplitContainer3.Panel2Collapsed = True
         ' Adding the shared panel here moves it from its current parent.
         SplitContainer4.Panel1.Controls.Add(pn_sharedControl)
 

@@ -1053,7 +1053,7 @@ Partial Class f_Repeater
         Me.bt_calc.Size = New System.Drawing.Size(60, 46)
         Me.bt_calc.Text = "情報分析"
         Me.bt_calc.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
-        Me.bt_calc.Visible = False
+        Me.bt_calc.Visible = True
         '
         'ToolStripSeparator3
         '
@@ -1069,7 +1069,7 @@ Partial Class f_Repeater
         Me.bt_ditCalc.Size = New System.Drawing.Size(60, 46)
         Me.bt_ditCalc.Text = "詳細分析"
         Me.bt_ditCalc.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
-        Me.bt_ditCalc.Visible = False
+        Me.bt_ditCalc.Visible = True
         '
         'bt_chertArea
         '
