@@ -25,14 +25,19 @@ Public Class MailImportTests
         Dim part As New MimeKit.TextPart("plain")
         part.SetText("iso-2022-jp", body)
         msg.Body = part
+        Dim before = Maildir(mailbox).Count
         Using c As New MailKit.Net.Smtp.SmtpClient
             c.Connect("127.0.0.1", 25, MailKit.Security.SecureSocketOptions.None)
             c.Send(msg, New MimeKit.MailboxAddress("", "order@rakuten.example"), {New MimeKit.MailboxAddress("", mailbox)})
             c.Disconnect(True)
         End Using
+        ' delivered before the program polls
+        Assert.True(Ui.WaitFor(Function() Maildir(mailbox).Count > before, 10))
     End Sub
 
     Friend Shared Sub ClearOrders()
+        ' start-up patches the local DB again, whatever an earlier run left
+        ORDER_ANALYSIS_SYSTEM.My.MySettings.Default.dbPachVer = 0
         For Each t In {"t_注文情報", "t_注文者情報", "t_注文詳細", "t_商品マスタ", "t_取得失敗メール情報", "t_モールマスタ", "t_メールアドレスマスタ"}
             Local("DELETE FROM " & t)
         Next

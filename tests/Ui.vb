@@ -31,6 +31,7 @@ Public Class Ui
                                  End Try
                              End Sub)
         th.SetApartmentState(ApartmentState.STA)
+        th.IsBackground = True
         th.Start()
         If Not th.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("UI test did not finish")
         If err IsNot Nothing Then Throw New Exception(err.Message, err)
