@@ -48,7 +48,11 @@ chown vmail:vmail /var/mail/vhosts
 echo "@ vmail" > /etc/smtpd/oas-vusers
 cp "$conf/smtpd.conf" /etc/smtpd.conf
 if ! pgrep -x smtpd >/dev/null; then smtpd; fi
-cp "$conf/dovecot.conf" /etc/dovecot/oas.conf
+if ! cmp -s "$conf/dovecot.conf" /etc/dovecot/oas.conf 2>/dev/null; then
+  cp "$conf/dovecot.conf" /etc/dovecot/oas.conf
+  pkill -f "dovecot -c /etc/dovecot/oas.conf" || true
+  for i in $(seq 20); do pgrep -f "dovecot -c /etc/dovecot/oas.conf" >/dev/null || break; sleep 0.5; done
+fi
 cp "$conf/dovecot-sql.conf.ext" /etc/dovecot/oas-sql.conf.ext
 cp "$conf/dovecot-users" /etc/dovecot/oas-users
 chmod 640 /etc/dovecot/oas-sql.conf.ext /etc/dovecot/oas-users

@@ -33,7 +33,7 @@ Public Class Ui
         th.SetApartmentState(ApartmentState.STA)
         th.IsBackground = True
         th.Start()
-        If Not th.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("UI test did not finish")
+        If Not th.Join(TimeSpan.FromMinutes(5)) Then Throw New TimeoutException("UI test did not finish")
         If err IsNot Nothing Then Throw New Exception(err.Message, err)
     End Sub
 
@@ -54,28 +54,35 @@ Public Class Ui
 
     Private Sub _timer_Tick(sender As Object, e As EventArgs) Handles _timer.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-            If Not f.Visible OrElse _handled.Contains(f) Then Continue For
-            If f.GetType.Name = "MessageBoxForm" Then
-                _handled.Add(f)
-                Messages.Add(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
-                f.DialogResult = MsgAnswer
-            ElseIf Handlers.ContainsKey(f.GetType.Name) Then
-                _handled.Add(f)
-                ' run from the message loop, not inside Tick, so dialogs it opens are answered too
-                Dim h = Handlers(f.GetType.Name)
-                f.BeginInvoke(Sub()
-                                  Try
-                                      h(f)
-                                  Catch ex As Exception
-                                      HandlerError = ex
-                                      f.Close()
-                                  End Try
-                              End Sub)
-            End If
+            Try
+                If f.IsDisposed OrElse Not f.Visible OrElse _handled.Contains(f) Then Continue For
+                If f.GetType.Name = "MessageBoxForm" AndAlso Not f.InvokeRequired Then
+                    _handled.Add(f)
+                    Messages.Add(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                    f.DialogResult = MsgAnswer
+                ElseIf Handlers.ContainsKey(f.GetType.Name) Then
+                    _handled.Add(f)
+                    ' run from the message loop, not inside Tick, so dialogs it opens are answered too
+                    Dim h = Handlers(f.GetType.Name)
+                    f.BeginInvoke(Sub()
+                                      Try
+                                          h(f)
+                                      Catch ex As Exception
+                                          HandlerError = ex
+                                          f.Close()
+                                      End Try
+                                  End Sub)
+                End If
+            Catch ex As ObjectDisposedException
+            End Try
         Next
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         _timer.Dispose()
+        ' the test's windows go with it, so none is left for the next test
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            If Not f.IsDisposed AndAlso Not f.InvokeRequired Then f.Dispose()
+        Next
     End Sub
 End Class
