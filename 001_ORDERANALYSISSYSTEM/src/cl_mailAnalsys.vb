@@ -608,7 +608,7 @@ Public Class cl_mailAnalsys : Implements IDisposable
         monParam._sqlClient = sqlClient
         monParam._unkStoreName = ukStoreName
         monParam.cli_localDbOper = Me.cli_localDbOper
-        monParam.ShowDialog()
+        Application.OpenForms(0).Invoke(Sub() monParam.ShowDialog()) ' on the screen's thread (a dialog on the worker thread hangs Mono)
 
         ' The result is read before Dispose so the dialog's field is still available.
         unknownStoreSetting = monParam._resStoreCode
