@@ -129,6 +129,8 @@ Public Class MailImportTests
     Public Sub J8_an_unknown_store_is_added_renamed_or_recorded_as_failed()
         ClearOrders()
         UseShopAccount()
+        ' the alert of a failed mail has its own test
+        ORDER_ANALYSIS_SYSTEM.My.MySettings.Default.isAnalyErrRepFlag = False
         Send(Shop, "注文1", MailBody("order.txt", "新しいショップ", "200000-20240305-0000000001"))
         Ui.Run(Sub(u)
                    u.Handlers("f_autoStoreName") = Sub(f)
