@@ -42,7 +42,9 @@ Public Class cl_mailAnalsys : Implements IDisposable
         楽天注文確認メール
     End Enum
 
+    Private _mainForm As f_main
     Public Sub New(ByRef mainFrom As f_main)
+        _mainForm = mainFrom
         _rootData = mainFrom.cli_rootData
         ' The pattern table is taken once here. analyMail_sub reads only this field.
         Me._patMas = Me._rootData.rp_importPatternData
@@ -608,7 +610,7 @@ Public Class cl_mailAnalsys : Implements IDisposable
         monParam._sqlClient = sqlClient
         monParam._unkStoreName = ukStoreName
         monParam.cli_localDbOper = Me.cli_localDbOper
-        Application.OpenForms(0).Invoke(Sub() monParam.ShowDialog()) ' on the screen's thread (a dialog on the worker thread hangs Mono)
+        _mainForm.Invoke(Sub() monParam.ShowDialog()) ' on the screen's thread (a dialog on the worker thread hangs Mono)
 
         ' The result is read before Dispose so the dialog's field is still available.
         unknownStoreSetting = monParam._resStoreCode
