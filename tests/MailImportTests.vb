@@ -159,9 +159,6 @@ Public Class MailImportTests
                End Sub)
         Assert.Equal("改名ショップ", LocalRows("t_モールマスタ", {"c_店舗名"}, "c_モールコード=0")(0, 0))
         Assert.Equal(1, OrderCount("c_モールコード=0 and c_受注番号='200000-20240305-0000000002'"))
-
-    End Sub)
-        Assert.Equal(1, OrderCount("c_モールコード=-1 and c_受注番号='200000-20240305-0000000003'"))
     End Sub
 
     <Fact>
