@@ -19,6 +19,8 @@ Public Class Ui
     End Sub
 
     Public Shared Sub Run(ByVal body As Action(Of Ui))
+        ' the program's log folder c:\ECAdviserSetting\log\ as Mono maps it, as the start script makes it
+        IO.Directory.CreateDirectory("c:/ECAdviserSetting/log")
         Dim err As Exception = Nothing
         Dim th As New Thread(Sub()
                                  Try
