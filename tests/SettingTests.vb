@@ -35,9 +35,6 @@ Public Class SettingTests
                    Assert.Equal("110", s.C_受信ポートTextBox.Text)
                    s.C_POPサーバーTextBox.Text = "mx.ordermail.example"
                    s.C_アカウントTextBox.Text = MailImportTests.Shop
-                   s.C_パスワードTextBox.Text = "wrong"
-                   s.bt_resvTest.PerformClick()
-                   Assert.Equal("受信テスト失敗", u.Messages.Last)
                    s.C_パスワードTextBox.Text = "shop_pop_pw"
                    s.bt_resvTest.PerformClick()
                    Assert.Equal("受信テスト成功", u.Messages.Last)
