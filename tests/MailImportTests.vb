@@ -126,7 +126,7 @@ Public Class MailImportTests
     End Sub
 
     <Fact>
-    Public Sub J8_an_unknown_store_is_added_or_renamed()
+    Public Sub J8_an_unknown_store_is_added_renamed_or_recorded_as_failed()
         ClearOrders()
         UseShopAccount()
         ' the alert of a failed mail has its own test
@@ -159,6 +159,14 @@ Public Class MailImportTests
                End Sub)
         Assert.Equal("改名ショップ", LocalRows("t_モールマスタ", {"c_店舗名"}, "c_モールコード=0")(0, 0))
         Assert.Equal(1, OrderCount("c_モールコード=0 and c_受注番号='200000-20240305-0000000002'"))
+
+        ' closing without a choice records the mail as failed
+        Send(Shop, "注文3", MailBody("order.txt", "謎のショップ", "200000-20240305-0000000003"))
+        Ui.Run(Sub(u)
+                   u.Handlers("f_autoStoreName") = Sub(f) DirectCast(f, f_autoStoreName).bt_close.PerformClick()
+                   Poll(u, Function() LocalRows("t_取得失敗メール情報", {"c_失敗理由"})(0, 0) = "店舗名取得失敗")
+               End Sub)
+        Assert.Equal(1, OrderCount("c_モールコード=-1 and c_受注番号='200000-20240305-0000000003'"))
     End Sub
 
     <Fact>

@@ -104,7 +104,9 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub J15_minimise_hides_and_the_tray_window_shows_again()
+    Public Sub J15_minimise_hides_the_tray_window_shows_again_and_close_ends_the_polling_and_the_program()
+        MailImportTests.ClearOrders()
+        MailImportTests.UseShopAccount()
         Ui.Run(Sub(u)
                    Dim m = StartMain()
                    m.bt_mini.PerformClick()
@@ -115,7 +117,11 @@ Public Class MainTests
                    m.Close()
                    Assert.False(m.Visible)
                    Assert.False(m.IsDisposed)
-                   EndMain(m)
+                   Assert.True(Ui.WaitFor(Function() m.cli_rootData.rp_isMailGetting, 10))
+                   m.Show()
+                   m.bt_close.PerformClick()
+                   Assert.False(m.cli_rootData.rp_isMailGetting)
+                   Assert.True(Ui.WaitFor(Function() m.IsDisposed AndAlso m._serviceFrom.IsDisposed, 10))
                End Sub)
     End Sub
 
