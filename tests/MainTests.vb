@@ -13,7 +13,6 @@ Public Class MainTests
     End Function
 
     Private Shared Sub EndMain(ByVal m As f_main)
-        If m._serviceFrom.cli_mailClient IsNot Nothing Then m._serviceFrom.cli_mailClient.stopGetOrderMailAnaly()
         m.isEnd = True
         m._serviceFrom.Close()
         m.Close()

@@ -53,7 +53,6 @@ Public Class SettingTests
                    ' the running program has the saved stores
                    Assert.Equal("二号店", m.cli_rootData.rp_mallMasData(2, 0))
                    Assert.True(Ui.WaitFor(Function() m._serviceFrom.bgw_resvMail.IsBusy, 5))
-                   m._serviceFrom.cli_mailClient.stopGetOrderMailAnaly()
                    m.isEnd = True : m._serviceFrom.Close() : m.Close()
                End Sub)
         Assert.Equal("5", ORDER_ANALYSIS_SYSTEM.My.MySettings.Default.mailGettingSpanByMin)
