@@ -7,7 +7,8 @@ bash "$here/scripts/setup.sh"
 dotnet build "$here/001_ORDERANALYSISSYSTEM/src/ORDERANALYSISSYSTEM.vbproj" -nologo -v q -clp:ErrorsOnly
 out="$here/001_ORDERANALYSISSYSTEM/src/bin/Debug/net48"
 cd "$out"
-# the log folder c:\ECAdviserSetting\log\ as Mono's MONO_IOMAP maps it (relative to the working folder)
+# the log folder c:\ECAdviserSetting\log\: on Mono the program uses c:/ECAdviserSetting/log under the
+# working folder (Mono 6.8 takes backslashes as part of a file name)
 mkdir -p "c:/ECAdviserSetting/log"
 export LANG=ja_JP.UTF-8 TZ=Asia/Tokyo MONO_IOMAP=all
 if [ -n "${DISPLAY:-}" ]; then

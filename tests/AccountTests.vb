@@ -53,6 +53,7 @@ Public Class AccountTests
                    m.isEnd = True : m._serviceFrom.Close() : m.Close()
                End Sub)
         Dim user = UserRow("hanako@shop.example")
+        Assert.Equal("サトウハナコ", user("c_satffNameRpi"))
         Assert.Equal("false", user("c_enabFlag"))
         Assert.Equal("false", user("c_delFlag"))
         Assert.Equal(22, user("c_authString").Length)

@@ -36,15 +36,56 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub J2_log_viewer_shows_the_days_log()
-        ' the program's own log path (c:\ECAdviserSetting\log\ + \ + yyyyMMdd)
-        Dim logFile = Function(d As Date) "c:\ECAdviserSetting\log\" & "\" & hs_day.cnvDayToSir(d)
-        For Each d In {Today, Today.AddDays(-1)}
-            If IO.File.Exists(logFile(d)) Then IO.File.Delete(logFile(d))
-        Next
+    Public Sub J1_a_clock_an_hour_off_the_time_server_ends_the_program()
+        ' the test's own time server on another loopback address, an hour ahead of this machine
+        Using ntp As New Net.Sockets.UdpClient(New Net.IPEndPoint(Net.IPAddress.Parse("127.0.0.2"), 123))
+            Dim answer = Threading.Tasks.Task.Run(Sub()
+                                                      Dim from As Net.IPEndPoint = Nothing
+                                                      ntp.Receive(from)
+                                                      Dim reply(47) As Byte
+                                                      reply(0) = &H1C
+                                                      Dim secs = CUInt((Date.UtcNow.AddHours(1) - #1/1/1900#).TotalSeconds)
+                                                      BitConverter.GetBytes(secs).Reverse.ToArray.CopyTo(reply, 40)
+                                                      ntp.Send(reply, reply.Length, from)
+                                                  End Sub)
+            SetNtpServer("127.0.0.2")
+            Try
+                Ui.Run(Sub(u)
+                           Dim m = StartMain()
+                           Assert.Contains("時刻設定がずれている可能性があります。", u.Messages.Single)
+                           Assert.True(Ui.WaitFor(Function() m.IsDisposed, 10))
+                       End Sub)
+            Finally
+                SetNtpServer("127.0.0.1")
+            End Try
+            Assert.True(answer.IsCompleted)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Points the program's ntpServer setting at another address. Mono keeps the loaded config and
+    ''' does not read the file again, so the loaded copy is changed.
+    ''' </summary>
+    Private Shared Sub SetNtpServer(ByVal address As String)
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Instance
+        Dim sys = GetType(System.Configuration.ConfigurationManager).GetField("configSystem", flags).GetValue(Nothing)
+        Dim cfg = DirectCast(sys.GetType.GetField("cfg", flags).GetValue(sys), System.Configuration.Configuration)
+        cfg.AppSettings.Settings("ntpServer").Value = address
+    End Sub
+
+    <Fact>
+    Public Sub J2_log_viewer_shows_the_days_log_from_its_folder()
+        ' xdg-open hands a folder to $BROWSER when no file manager is there: it leaves a mark in it
+        Environment.SetEnvironmentVariable("BROWSER", "touch %s/opened")
         Ui.Run(Sub(u)
                    Dim m = StartMain()
+                   Dim dir = m.cli_rootData.rp_logingDir
+                   Dim logFile = Function(d As Date) IO.Path.Combine(dir, hs_day.cnvDayToSir(d))
+                   For Each f In {logFile(Today), logFile(Today.AddDays(-1)), IO.Path.Combine(dir, "opened")}
+                       If IO.File.Exists(f) Then IO.File.Delete(f)
+                   Next
                    m.cli_logOper.inputLog("12:00: メールの解析に失敗しました。")
+                   Assert.Contains(hs_day.cnvDayToSir(Today), IO.Directory.GetFiles(dir).Select(Function(f) IO.Path.GetFileName(f)).ToArray)
                    Assert.Equal("12:00: メールの解析に失敗しました。" & vbCrLf,
                                 IO.File.ReadAllText(logFile(Today), Text.Encoding.GetEncoding("shift_jis")))
                    m.bt_decrDay.PerformClick()
@@ -52,6 +93,10 @@ Public Class MainTests
                    Assert.Equal("", m.tb_log.Text)
                    m.bt_incrDay.PerformClick()
                    Assert.Contains("メールの解析に失敗しました。", m.tb_log.Text)
+                   ' the chosen day is readable in its box (Mono laid it out 1 px wide)
+                   Assert.True(m.tb_logDay.TextBox.Width >= TextRenderer.MeasureText(m.tb_logDay.Text, m.tb_logDay.Font).Width * 0.9)
+                   m.bt_openDir.PerformClick()
+                   Assert.True(Ui.WaitFor(Function() IO.File.Exists(IO.Path.Combine(dir, "opened")), 10))
                    EndMain(m)
                End Sub)
     End Sub

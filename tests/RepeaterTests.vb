@@ -57,6 +57,12 @@ Public Class RepeaterTests
                    Assert.Equal("2", Cells(r.dg_data, 2)(1))      ' repeaters
                    Assert.Equal("1", Cells(r.dg_data, 3)(1))      ' average repeat purchases
                    Assert.Equal("4", Cells(r.dg_data, 4)(1))      ' new customers
+                   ' the period band is drawn across the row: grey under the 値 column too
+                   Using bmp As New Bitmap(r.dg_data.Width, r.dg_data.Height), g = Graphics.FromImage(bmp)
+                       GetType(Control).GetMethod("OnPaint", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(r.dg_data, {New PaintEventArgs(g, r.dg_data.ClientRectangle)})
+                       Dim c = r.dg_data.GetCellDisplayRectangle(1, 0, False)
+                       Assert.Equal(Color.Gray.ToArgb, bmp.GetPixel(c.X + 5, c.Y + c.Height \ 2).ToArgb)
+                   End Using
                    ' the estimate rows from the inputs
                    For Each v In {({6, "300000"}), ({7, "1000"}), ({8, "3"}), ({9, "60000"}), ({10, "40"})}
                        r.dg_data.Rows(CInt(v(0))).Cells(1).Value = v(1)
@@ -125,8 +131,10 @@ Public Class RepeaterTests
                    Assert.Equal(15, r.dg_data.Rows.Count)
                    Assert.Equal("2024年1月10日", r.dg_data.Rows(0).Cells(0).Value)
                    Assert.Equal("2024年1月24日", r.dg_data.Rows(14).Cells(0).Value)
-                   ' the step buttons work once the chart area is opened with auto-adjust on
+                   ' the step buttons work once the chart area is opened with auto-adjust on, the
+                   ' forward one at the chart panel's right edge
                    r.bt_ditCalc.PerformClick()
+                   Assert.InRange(r.bt_incrDay.Right, r.bt_incrDay.Parent.ClientSize.Width - 20, r.bt_incrDay.Parent.ClientSize.Width)
                    r.bt_incrDay.PerformClick()
                    Assert.Equal("2024年1月11日", r.dg_data.Rows(0).Cells(0).Value)
                    r.bt_decrDay.PerformClick()
@@ -150,8 +158,12 @@ Public Class RepeaterTests
                    Assert.Equal("2024年2月", feb.Cells(2).Value)
                    Assert.Equal({"1", "1", "2024年2月", "33.3", "1", "1", "1", "0", "1000", "6000", "1000", "6000"}, Cells(r.dg_basicCalc, 2).Take(12))
                    Assert.True(r.ct_basicCalc.Series.Count > 0)
-                   feb.Cells(12).Value = "20"
-                   r.calcDgDataBasic(feb)
+                   ' the margin is edited as a user does: its cell, its edit box, then another row
+                   r.dg_basicCalc.CurrentCell = feb.Cells(12)
+                   r.dg_basicCalc.BeginEdit(True)
+                   r.dg_basicCalc.EditingControl.Text = "20"
+                   r.dg_basicCalc.CurrentCell = r.dg_basicCalc.Rows(1).Cells(2)
+                   Assert.Equal("20", feb.Cells(12).Value)
                    Assert.Equal({"1980", "8980", "1796", "898"}, Cells(r.dg_basicCalc, 2).Skip(13).Take(4))
                    ' the preset combo chooses the chart's columns
                    r.cb_cheatType.SelectedIndex = 2

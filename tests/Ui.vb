@@ -30,7 +30,8 @@ Public Class Ui
     Private Shared _uiThread As Concurrent.BlockingCollection(Of Action)
 
     Public Shared Sub Run(ByVal body As Action(Of Ui))
-        ' the program's log folder c:\ECAdviserSetting\log\ as Mono maps it, as the start script makes it
+        ' the program's log folder c:\ECAdviserSetting\log\ (under the working folder on Mono), as the
+        ' start script makes it
         IO.Directory.CreateDirectory("c:/ECAdviserSetting/log")
         If _uiThread Is Nothing Then
             Dim q As New Concurrent.BlockingCollection(Of Action)

@@ -24,6 +24,6 @@ Public Class cl_logOper
     End Sub
 
     Public Sub inputLog(ByVal txt As String)
-        lordatix.hs_string.textOutOver(_ROOTDATA.rp_logingDir & "\" & lordatix.hs_day.cnvDayToSir(Today), txt & vbCrLf)
+        lordatix.hs_string.textOutOver(IO.Path.Combine(_ROOTDATA.rp_logingDir, lordatix.hs_day.cnvDayToSir(Today)), txt & vbCrLf)
     End Sub
 End Class

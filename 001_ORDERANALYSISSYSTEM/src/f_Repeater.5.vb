@@ -218,22 +218,24 @@ Partial Public Class f_Repeater
             ' In mode 1 only rows 0, 5 and 11 are drawn as merged bands; every other row falls
             ' through to the default painting.
             If e.RowIndex <> 11 AndAlso e.RowIndex <> 0 AndAlso e.RowIndex <> 5 Then Exit Sub
-            ' Columns 1 and up of a merged row are marked handled without drawing anything, so the
-            ' band that column 0 draws across them is not painted over.
-            If e.ColumnIndex <> 0 Then
-                '0列以外の時は塗りつぶす（くぼんで見える）
+            ' Columns 0 to 2 of a merged row are marked handled without drawing anything, and the
+            ' last one, column 3, draws the band across all four: Mono fills each cell just before
+            ' its CellPainting, which would paint over a band drawn by column 0.
+            If e.ColumnIndex <> 3 Then
+                '3列以外の時は塗りつぶす（くぼんで見える）
                 e.Handled = True
                 Exit Sub
             Else
                 ' 注)ドキュメントのままでは列幅が違う場合、動作がおかしくなるため、修正
-                Dim rc2 As DataGridViewCell = dg_data(e.ColumnIndex + 1, e.RowIndex)
-                Dim rc3 As DataGridViewCell = dg_data(e.ColumnIndex + 2, e.RowIndex)
-                Dim rc4 As DataGridViewCell = dg_data(e.ColumnIndex + 3, e.RowIndex)
+                Dim rc2 As DataGridViewCell = dg_data(e.ColumnIndex - 1, e.RowIndex)
+                Dim rc3 As DataGridViewCell = dg_data(e.ColumnIndex - 2, e.RowIndex)
+                Dim rc4 As DataGridViewCell = dg_data(e.ColumnIndex - 3, e.RowIndex)
                 ' 描画する範囲を決定する
                 Dim rect As Rectangle = e.CellBounds
-                ' The band spans column 0 plus the next three columns, so mode 1 needs at least
+                ' The band spans column 3 plus the three columns before it, so mode 1 needs at least
                 ' four columns. Widths are summed cell by cell, e.g. 80 + 60 + 60 + 60 gives 260.
                 rect.Width += rc2.Size.Width + rc3.Size.Width + rc4.Size.Width
+                rect.X -= rc2.Size.Width + rc3.Size.Width + rc4.Size.Width
                 ' 背景で塗りつぶす（くぼんで見える現象を打ち消す）
                 Dim bgBrush As New SolidBrush(e.CellStyle.BackColor)
                 ' Moving the rectangle up and left by one pixel makes the fill and border cover
@@ -244,8 +246,8 @@ Partial Public Class f_Repeater
 
                 ' セルの境界線を描画する
                 e.Graphics.DrawRectangle(New Pen(dg_data.GridColor), rect)
-                ' テキストを描画する
-                TextRenderer.DrawText(e.Graphics, e.FormattedValue.ToString(), _
+                ' テキストを描画する (the band's text is column 0's)
+                TextRenderer.DrawText(e.Graphics, rc4.FormattedValue.ToString(), _
                     e.CellStyle.Font, rect, e.CellStyle.ForeColor, _
                     TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
                 e.Handled = True

@@ -447,9 +447,9 @@ Partial Public Class f_Repeater
         creChert_basic()
     End Sub
 
-    Private Sub dg_basicCalc_RowValidating(sender As Object, e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dg_basicCalc.RowValidating
-        ' This recalculates the row when the user leaves it, so an edited profit rate is reflected
-        ' in the derived figures.
+    Private Sub dg_basicCalc_CellEndEdit(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg_basicCalc.CellEndEdit
+        ' This recalculates the row when the user leaves an edited cell (Mono's grid raises no
+        ' RowValidating), so an edited profit rate is reflected in the derived figures.
         calcDgDataBasic(dg_basicCalc.Rows(e.RowIndex))
     End Sub
 

@@ -944,7 +944,7 @@ Partial Class f_Repeater
         Me.bt_incrDay.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.bt_incrDay.Image = CType(resources.GetObject("bt_incrDay.Image"), System.Drawing.Image)
-        Me.bt_incrDay.Location = New System.Drawing.Point(1339, 90)
+        Me.bt_incrDay.Location = New System.Drawing.Point(58, 90)
         Me.bt_incrDay.Name = "bt_incrDay"
         Me.bt_incrDay.Size = New System.Drawing.Size(28, 446)
         Me.bt_incrDay.TabIndex = 4

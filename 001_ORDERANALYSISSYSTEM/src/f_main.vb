@@ -45,10 +45,10 @@ Public Class f_main
         If IsDate(tb_logDay.Text) = False Then Exit Sub
         Dim wp_logFileName As String = hs_day.cnvDayToSir(CDate(tb_logDay.Text))
         ' The log file for the chosen day is read as Shift_JIS text.
-        If hs_file.isInFile(cli_rootData.rp_logingDir & "\" & wp_logFileName) = False Then
+        If hs_file.isInFile(IO.Path.Combine(cli_rootData.rp_logingDir, wp_logFileName)) = False Then
             Exit Sub
         End If
-        tb_log.Text = hs_string.textIn(cli_rootData.rp_logingDir & "\" & wp_logFileName, "shift_jis")
+        tb_log.Text = hs_string.textIn(IO.Path.Combine(cli_rootData.rp_logingDir, wp_logFileName), "shift_jis")
     End Sub
 
 
@@ -172,6 +172,8 @@ Public Class f_main
             If Now < wp_gloDayAft10min OrElse Now > wp_gloDayFor10min Then
                 MsgBox("時刻設定がずれている可能性があります。時刻設定を確認してください。" & vbCrLf & _
                        "EC Adviserを終了します。")
+                ' as bt_close_Click: without isEnd, FormClosing cancels the close and only hides the form
+                isEnd = True
                 Application.Exit()
             End If
         Catch ex As Exception
@@ -179,10 +181,13 @@ Public Class f_main
         End Try
 
         '読み込み
-        cli_rootData.rp_logingDir = "c:\ECAdviserSetting\log\"
+        ' one real folder on every system: Mono takes backslashes as part of a file name
+        cli_rootData.rp_logingDir = IO.Path.GetFullPath("c:\ECAdviserSetting\log\".Replace("\"c, IO.Path.DirectorySeparatorChar))
         ' Setting this text raises TextChanged, which calls showLog, so rp_logingDir must be
         ' assigned before this line.
         tb_logDay.Text = Today.ToString("D")
+        ' the designer's size again: Mono's ToolStrip first lays the day box out at width 0
+        tb_logDay.Size = New Size(100, 31)
         Me.Location = New Point(0, 0)
 
         Dim wp_mySQlCli As New hs_mySql_ins_var(My.Settings.CONSTRING_REMDB)
@@ -271,7 +276,12 @@ Public Class f_main
     End Sub
 
     Private Sub bt_openDir_Click(sender As System.Object, e As System.EventArgs) Handles bt_openDir.Click
-        System.Diagnostics.Process.Start(cli_rootData.rp_logingDir)
+        ' Mono's Process.Start opens no folder: the desktop's xdg-open does
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            System.Diagnostics.Process.Start("xdg-open", """" & cli_rootData.rp_logingDir & """")
+        Else
+            System.Diagnostics.Process.Start(cli_rootData.rp_logingDir)
+        End If
     End Sub
 
     Private Sub bt_incrDay_Click(sender As System.Object, e As System.EventArgs) Handles bt_incrDay.Click

@@ -75,6 +75,7 @@ Public Class f_user_add
             tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_mailAdrr.ToString, tb_mail.Text)
             tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_pass.ToString, tb_pass.Text)
             tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_satffName.ToString, tb_name.Text)
+            tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_satffNameRpi.ToString, tb_hurigana.Text)
             tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_tel.ToString, tb_tel.Text)
             tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_zipCode.ToString, tb_zipCode.Text)
 
