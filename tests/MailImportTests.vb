@@ -107,7 +107,8 @@ Public Class MailImportTests
     Public Sub J7_a_mail_that_fails_parsing_is_stored_logged_and_alerted()
         ClearOrders()
         UseShopAccount()
-        Dim logFile = "c:\ECAdviserSetting\log\" & "\" & hs_day.cnvDayToSir(Today)
+        ' the day's file in the program's log folder (c:\ECAdviserSetting\log\ under the working folder on Mono)
+        Dim logFile = IO.Path.Combine("c:", "ECAdviserSetting", "log", hs_day.cnvDayToSir(Today))
         If IO.File.Exists(logFile) Then IO.File.Delete(logFile)
         Send(Shop, "【楽天市場】注文内容ご確認（自動配信メール）", MailBody("order.txt", "テストショップ", "100000-20240305-0000000003", items:=""))
         Dim alerted As Boolean = False

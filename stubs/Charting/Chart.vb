@@ -183,7 +183,17 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public ReadOnly Property ChartAreas As New NamedCollection(Of ChartArea)(Function(a) a.Name)
         Public ReadOnly Property Legends As New LegendCollection
         Public ReadOnly Property Annotations As New NamedCollection(Of Annotation)(Function(a) a.Name)
+        Private _dataSource As Object
+        ''' <summary>A new data source redraws the chart, as the real control does.</summary>
         Public Property DataSource As Object
+            Get
+                Return _dataSource
+            End Get
+            Set(ByVal value As Object)
+                _dataSource = value
+                Invalidate()
+            End Set
+        End Property
         Public Event GetToolTipText As EventHandler(Of ToolTipEventArgs)
         Private ReadOnly _tip As New ToolTip
 
