@@ -13,7 +13,8 @@ cp "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/n
 cp "$out/Tests.dll.config" "$out/xunit.console.exe.config"
 export LANG=ja_JP.UTF-8 TZ=Asia/Tokyo MONO_IOMAP=all
 rc=0
-xvfb-run -a -s "-screen 0 1280x1024x24" mono "$out/xunit.console.exe" "$out/Tests.dll" -noappdomain -parallel none -xml tests/bin/results.xml || rc=$?
+# no input: what the tests start (xdg-open and the helpers it tries) must not wait on a terminal
+xvfb-run -a -s "-screen 0 1280x1024x24" mono "$out/xunit.console.exe" "$out/Tests.dll" -noappdomain -parallel none -xml tests/bin/results.xml </dev/null || rc=$?
 python3 - "$here/tests/bin/results.xml" <<'PY' || true
 import sys, xml.etree.ElementTree as E
 a = E.parse(sys.argv[1]).getroot().find('assembly')
