@@ -19,13 +19,13 @@ fi
 grep -q "smtp.ordermail.example" /etc/hosts || \
   echo "127.0.0.1 smtp.ordermail.example mx.ordermail.example smtp.mail.yahoo.co.jp" >> /etc/hosts
 
-# MariaDB (the client's character set is given, so the schemas load whatever LANG the shell has)
+# MariaDB
 cp "$conf/mariadb.cnf" /etc/mysql/mariadb.conf.d/90-oas.cnf
 if ! mysqladmin ping >/dev/null 2>&1; then
   service mariadb start >/dev/null
 fi
 for i in $(seq 30); do mysqladmin ping >/dev/null 2>&1 && break; sleep 1; done
-mysql --default-character-set=utf8mb4 <<SQL
+mysql <<SQL
 CREATE DATABASE IF NOT EXISTS mydb DEFAULT CHARACTER SET utf8mb4;
 CREATE DATABASE IF NOT EXISTS postfix DEFAULT CHARACTER SET utf8mb4;
 CREATE DATABASE IF NOT EXISTS oas_local DEFAULT CHARACTER SET utf8mb4;
@@ -37,9 +37,9 @@ GRANT SELECT ON postfix.* TO 'oas_mail'@'%';
 CREATE USER IF NOT EXISTS 'oas_standin'@'%' IDENTIFIED BY 'oas_standin_pw';
 GRANT ALL ON oas_local.* TO 'oas_standin'@'%';
 SQL
-mysql --default-character-set=utf8mb4 mydb < "$here/db/remote_mydb.sql"
-mysql --default-character-set=utf8mb4 postfix < "$here/db/postfix.sql"
-mysql --default-character-set=utf8mb4 oas_local < "$here/db/local_base.sql"
+mysql mydb < "$here/db/remote_mydb.sql"
+mysql postfix < "$here/db/postfix.sql"
+mysql oas_local < "$here/db/local_base.sql"
 
 # mail: opensmtpd delivers, dovecot serves POP3
 id vmail >/dev/null 2>&1 || useradd -r -M -d /var/mail/vhosts -s /usr/sbin/nologin vmail
