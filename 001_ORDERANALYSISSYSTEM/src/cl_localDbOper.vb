@@ -238,10 +238,13 @@ Public Class cl_localDbOper
         Try
 
             Dim sqlClient As New lordatix.hs_sql_ins_var(My.Settings.CONSTRING_LOCALDB)
-            sqlClient.delRow(cl_rootData.e_localDbTables.t_取得失敗メール情報.ToString,
-                         cl_rootData.e_nonGetMailCol.c_取得失敗メールコード.ToString,
-                         {nonGetMailCode})
-            sqlClient.Dispose()
+            Try
+                sqlClient.delRow(cl_rootData.e_localDbTables.t_取得失敗メール情報.ToString,
+                             cl_rootData.e_nonGetMailCol.c_取得失敗メールコード.ToString,
+                             {nonGetMailCode})
+            Finally
+                sqlClient.Dispose()
+            End Try
         Catch ex As Exception
             Return False
         End Try
