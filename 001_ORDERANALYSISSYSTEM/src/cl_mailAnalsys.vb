@@ -302,6 +302,9 @@ Public Class cl_mailAnalsys : Implements IDisposable
             ' Cancellation mails are always parsed with mall type "1". Every order row with that
             ' order number gets its cancel flag set to "true".
             orderCode = analyMail_sub(e_analyCont.受注番号, s(5), "1")
+            If orderCode = "" Then
+                Continue For
+            End If
             Dim upWhereCont(1, 0) As String
             upWhereCont(0, 0) = cl_rootData.e_orderMasCol.c_キャンセルフラグ.ToString
             upWhereCont(1, 0) = "true"
@@ -457,7 +460,7 @@ Public Class cl_mailAnalsys : Implements IDisposable
                 ' Following lines with LenB of 74 or more are taken as wrapped parts and appended.
                 ' The first shorter line ends the name without being added, as does the price
                 ' line.
-                Do Until hs_regx.isMaches(lineAry(j), "^価格\s*?[\d|,]*?\(円\)\s*?x", RegexOptions.Compiled Or RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+                Do Until j > lineAry.GetUpperBound(0) OrElse hs_regx.isMaches(lineAry(j), "^価格\s*?[\d|,]*?\(円\)\s*?x", RegexOptions.Compiled Or RegexOptions.IgnoreCase Or RegexOptions.Singleline)
 
                     If hs_string.LenB(lineAry(j)) < 74 Then
                         x = x + 1
