@@ -65,60 +65,69 @@ Public Class cl_mailClient
 
             'メールがある場合
             Dim checkTime As DateTime = DateAdd(DateInterval.Minute, -1, Now)
-            ' checkTime starts one minute in the past, so the first pass polls the mailbox at
-            ' once.
-            While getOrderMailAnalyStop = False
-                '前回のチェック時間より1分以上あける
-                If Now < checkTime Then
-                    ' The stop flag is tested on every pass while waiting, so a stop request is
-                    ' seen even between polls.
-                    Continue While
-                End If
-
-                Dim mails As List(Of String())
-                ' A SocketException is ignored, and the next poll is scheduled in the same way as
-                ' after a successful one.
-                Try
-                    mails = mailClient.getAllmail(True, True)
-                    ' Remote patterns are loaded only when mail has arrived, so an empty mailbox
-                    ' needs no remote connection.
-                    If mails.Count <> 0 Then
-                        '解析用データ取得
-                        Dim sql_ins_rem As New lordatix.hs_mySql_ins_var(My.Settings.CONSTRING_REMDB)
-                        _cli_authServerOper.setRp_importPatternData(sql_ins_rem)
-                        _cli_authServerOper.setRp_mallTypeMasData(sql_ins_rem)
-                        sql_ins_rem.Dispose()
-                        ' This flag is True only while analyMail runs.
-                        _ROOTDATA.rp_isMailAnaliysing = True
-                        '解析実行
-                        Dim analy As New cl_mailAnalsys(_mainForm)
-                        Dim sql_ins_local As New lordatix.hs_sql_ins_var(My.Settings.CONSTRING_LOCALDB)
-                        analy.analyMail(mails, sql_ins_local, isShowProgBar, progBarPatForm, "")
-                        analy.Dispose()
-                        sql_ins_local.Dispose()
-                        _ROOTDATA.rp_isMailAnaliysing = False
+            Try
+                ' checkTime starts one minute in the past, so the first pass polls the mailbox at
+                ' once.
+                While getOrderMailAnalyStop = False
+                    '前回のチェック時間より1分以上あける
+                    If Now < checkTime Then
+                        ' The stop flag is tested on every pass while waiting, so a stop request is
+                        ' seen even between polls.
+                        Continue While
                     End If
 
-                Catch ex As Net.Sockets.SocketException
-                    '普通に使っていればここには絶対に来ない
-                End Try
+                    Dim mails As List(Of String())
+                    ' A SocketException is ignored, and the next poll is scheduled in the same way as
+                    ' after a successful one.
+                    Try
+                        mails = mailClient.getAllmail(True, True)
+                        ' Remote patterns are loaded only when mail has arrived, so an empty mailbox
+                        ' needs no remote connection.
+                        If mails.Count <> 0 Then
+                            '解析用データ取得
+                            Dim sql_ins_rem As New lordatix.hs_mySql_ins_var(My.Settings.CONSTRING_REMDB)
+                            Try
+                                _cli_authServerOper.setRp_importPatternData(sql_ins_rem)
+                                _cli_authServerOper.setRp_mallTypeMasData(sql_ins_rem)
+                            Finally
+                                sql_ins_rem.Dispose()
+                            End Try
+                            ' This flag is True only while analyMail runs.
+                            _ROOTDATA.rp_isMailAnaliysing = True
+                            '解析実行
+                            Dim analy As New cl_mailAnalsys(_mainForm)
+                            Dim sql_ins_local As New lordatix.hs_sql_ins_var(My.Settings.CONSTRING_LOCALDB)
+                            Try
+                                analy.analyMail(mails, sql_ins_local, isShowProgBar, progBarPatForm, "")
+                            Finally
+                                analy.Dispose()
+                                sql_ins_local.Dispose()
+                            End Try
+                            _ROOTDATA.rp_isMailAnaliysing = False
+                        End If
 
-                'チェック時間を指定分後に設定
-                Dim span As Double = 3
-                Try
-                    ' If the setting is missing or cannot be read, the interval falls back to 3
-                    ' minutes. For example, with a span of 5 and a finished poll at 10:00, the
-                    ' next poll runs at 10:05.
-                    span = My.Settings.mailGettingSpanByMin
-                Catch ex As Exception
-                    span = 3
-                End Try
-                checkTime = DateAdd(DateInterval.Minute, span, Now)
+                    Catch ex As Net.Sockets.SocketException
+                        '普通に使っていればここには絶対に来ない
+                    End Try
 
-            End While
-            ' This line is reached only after a stop request, and it releases the wait in
-            ' stopGetOrderMailAnaly.
-            _ROOTDATA.rp_isMailGetting = False
+                    'チェック時間を指定分後に設定
+                    Dim span As Double = 3
+                    Try
+                        ' If the setting is missing or cannot be read, the interval falls back to 3
+                        ' minutes. For example, with a span of 5 and a finished poll at 10:00, the
+                        ' next poll runs at 10:05.
+                        span = My.Settings.mailGettingSpanByMin
+                    Catch ex As Exception
+                        span = 3
+                    End Try
+                    checkTime = DateAdd(DateInterval.Minute, span, Now)
+
+                End While
+            Finally
+                ' This line runs after a stop request or an exception, and it releases the wait in
+                ' stopGetOrderMailAnaly.
+                _ROOTDATA.rp_isMailGetting = False
+            End Try
         End If
     End Sub
 
@@ -138,6 +147,7 @@ Public Class cl_mailClient
             'wait
         End While
         progBar.Closewindow()
+        gifImage.Dispose()
     End Sub
 
 
