@@ -353,6 +353,7 @@ Partial Public Class f_Repeater
         ' The store must be checked before getDateClass_simple, which casts the selected item.
         If IsNothing(cb_store.SelectedItem) OrElse cb_store.SelectedItem.ToString = "" Then
             MsgBox("集計する店舗を選択してください。")
+            a_sql_ins_var.Dispose()
 
             Exit Sub
         End If
