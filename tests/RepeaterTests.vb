@@ -178,6 +178,23 @@ Public Class RepeaterTests
     End Sub
 
     <Fact>
+    Public Sub J12_an_order_hours_after_a_repeat_order_is_a_repeat_purchase()
+        ' A's fourth order, two hours after the repeat order of 2024-02-15, goes with that order
+        MakeOrders()
+        Local("INSERT INTO t_注文情報 ( c_注文情報コード,c_モールコード,c_注文者コード,c_受注番号,c_注文日時,c_支払方法,c_キャンセルフラグ,c_キャリア ) values ( '9','0','1','R-9','2024/02/15 12:00:00','銀行振込','false','0' )")
+        Local("INSERT INTO t_注文詳細 ( c_注文詳細コード,c_注文情報コード,c_商品コード,c_価格,c_数量 ) values ( '9','9','0','1000','1' )")
+        Ui.Run(Sub(u)
+                   Dim r = OpenRepeater(u)
+                   r.bt_basicCalc.PerformClick()
+                   r.bt_basicBunseki.PerformClick()
+                   ' A stays a repeater and not a new customer; its sales and order price are a repeater's
+                   Assert.Equal({"1", "1", "2024年2月"}, Cells(r.dg_basicCalc, 2).Take(3))
+                   Assert.Equal({"1000", "7000", "1000", "3500"}, Cells(r.dg_basicCalc, 2).Skip(8).Take(4))
+                   r.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub J12_clearing_saved_results_deletes_only_the_stores_rows()
         MakeOrders()
         Local("INSERT INTO t_計算済みデータ ( c_計算済みデータコード,c_モールコード,c_年月 ) values ( '1','0','2024年1月' )")

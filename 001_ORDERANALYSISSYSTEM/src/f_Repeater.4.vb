@@ -80,8 +80,8 @@ Partial Public Class f_Repeater
                     orderCount_After = sqlClient.sql_count_int(cl_rootData.e_localDbTables.t_注文情報.ToString, _limitSqlCommand & "c_キャンセルフラグ='false' and c_注文日時>='" & DateAdd(DateInterval.Hour, CDbl(-nm_repSpan.Value), CDate(getDs(4, loopCnt))) & "' and c_注文日時<'" & getDs(4, loopCnt) & "' and c_モールコード=" & storeCode & " and c_注文者コード=" & getDs(2, loopCnt))
 
                     If orderCount_After <> 0 Then
-                        orderCount = orderCount - (orderCount_After - 1)
-                        isRep = True
+                        orderCount = orderCount - orderCount_After
+                        isRep = (orderCount <= 1)
                     End If
                 End If
 
