@@ -243,9 +243,12 @@ Partial Public Class f_Repeater
                 rect.X = rect.X - 1
                 rect.Y = rect.Y - 1
                 e.Graphics.FillRectangle(bgBrush, rect)
+                bgBrush.Dispose()
 
                 ' セルの境界線を描画する
-                e.Graphics.DrawRectangle(New Pen(dg_data.GridColor), rect)
+                Using gridPen As New Pen(dg_data.GridColor)
+                    e.Graphics.DrawRectangle(gridPen, rect)
+                End Using
                 ' テキストを描画する (the band's text is column 0's)
                 TextRenderer.DrawText(e.Graphics, rc4.FormattedValue.ToString(), _
                     e.CellStyle.Font, rect, e.CellStyle.ForeColor, _
@@ -282,8 +285,8 @@ Partial Public Class f_Repeater
             kouAn_arari = lordatix.hs_var.stringToNumeric_custom(dg.Item(1, 9).Value)
             kouAn_kyakutanka = lordatix.hs_var.stringToNumeric_custom(dg.Item(1, 10).Value)
             If Not IsNumeric(kouAn_kouriyakuKingaku) OrElse kouAn_kouriyakuKingaku < 0 OrElse _
-                Not IsNumeric(kouAn_koudoku) OrElse kouAn_koudoku < 0 OrElse _
-                Not IsNumeric(kouAn_rieki) OrElse kouAn_rieki < 0 OrElse _
+                Not IsNumeric(kouAn_koudoku) OrElse kouAn_koudoku <= 0 OrElse _
+                Not IsNumeric(kouAn_rieki) OrElse kouAn_rieki <= 0 OrElse _
                 Not IsNumeric(kouAn_arari) OrElse kouAn_arari < 0 OrElse _
                 Not IsNumeric(kouAn_kyakutanka) OrElse kouAn_kyakutanka < 0 Then
                 MsgBox("入力値に誤りがあります")
@@ -426,7 +429,8 @@ Partial Public Class f_Repeater
         dr.Cells(14).Value = CInt(dr.Cells(8).Value) + CInt(dr.Cells(9).Value) + CInt(dr.Cells(13).Value)
         dr.Cells(15).Value = CInt(dr.Cells(14).Value) * (lordatix.hs_var.stringToNumeric_custom(dr.Cells(12).Value.ToString()) / 100)
         ' Cell 16 is cell 15 divided by cells 0 and 1 combined.
-        dr.Cells(16).Value = CInt(dr.Cells(15).Value) / (CInt(dr.Cells(0).Value) + CInt(dr.Cells(1).Value))
+        Dim chumonSuu As Integer = CInt(dr.Cells(0).Value) + CInt(dr.Cells(1).Value)
+        dr.Cells(16).Value = If(chumonSuu = 0, 0, CInt(dr.Cells(15).Value) / chumonSuu)
 
         saveDgRowData(dr)
 
@@ -438,41 +442,44 @@ Partial Public Class f_Repeater
         If dr.Index = 0 OrElse _limMode Then Exit Sub
 
         Dim sqlVar As New lordatix.hs_sql_ins_var(My.Settings.CONSTRING_LOCALDB)
-        Dim storeId As String = DirectCast(cb_store.SelectedItem, lordatix.hs_structure.valAndDispValItem).Id
+        Try
+            Dim storeId As String = DirectCast(cb_store.SelectedItem, lordatix.hs_structure.valAndDispValItem).Id
 
-        ' Any row with the same store, both interval settings and the same year-month is deleted
-        ' first. Each key therefore keeps one saved row, and saving again replaces it.
-        sqlVar.sql("DELETE FROM t_計算済みデータ WHERE c_モールコード=" & storeId & _
-                   " and c_リピーターと判断しない時間間隔=" & nm_repSpan.Value.ToString() & _
-                   " and c_年月='" & dr.Cells(2).Value.ToString().Replace("'", "''") & _
-                   "' and c_離脱者と判断する時間間隔=" & nm_reidatuSpan.Value)
+            ' Any row with the same store, both interval settings and the same year-month is deleted
+            ' first. Each key therefore keeps one saved row, and saving again replaces it.
+            sqlVar.sql("DELETE FROM t_計算済みデータ WHERE c_モールコード=" & storeId & _
+                       " and c_リピーターと判断しない時間間隔=" & nm_repSpan.Value.ToString() & _
+                       " and c_年月='" & dr.Cells(2).Value.ToString().Replace("'", "''") & _
+                       "' and c_離脱者と判断する時間間隔=" & nm_reidatuSpan.Value)
 
-        ' Keys are the column names from e_calcdData, and each is paired with the grid cell that
-        ' holds its value.
-        Dim dic As New Dictionary(Of String, String)
-        dic.Add(cl_rootData.e_calcdData.c_リピータの平均購入回数.ToString(), dr.Cells(5).Value.ToString())
-        dic.Add(cl_rootData.e_calcdData.c_リピータの購入回数.ToString(), dr.Cells(1).Value.ToString())
-        dic.Add(cl_rootData.e_calcdData.c_リピータ人数.ToString(), dr.Cells(4).Value.ToString())
-        dic.Add(cl_rootData.e_calcdData.c_リピータからの売上.ToString(), dr.Cells(9).Value.ToString())
-        dic.Add(cl_rootData.e_calcdData.c_リピーターの客単価.ToString(), dr.Cells(11).Value.ToString())
-        dic.Add(cl_rootData.e_calcdData.c_リピータを見込んだ利益.ToString(), dr.Cells(15).Value.ToString())
-        dic.Add(cl_rootData.e_calcdData.c_リピート率.ToString(), dr.Cells(3).Value.ToString())
-        dic.Add(cl_rootData.e_calcdData.c_新規顧客からの売上.ToString(), dr.Cells(8).Value.ToString())
-        dic.Add(cl_rootData.e_calcdData.c_新規客がリピータになった時の売上見込.ToString(), dr.Cells(13).Value.ToString())
-        dic.Add(cl_rootData.e_calcdData.c_新規客の客単価.ToString(), dr.Cells(10).Value.ToString())
-        dic.Add(cl_rootData.e_calcdData.c_新規顧客の購入回数.ToString(), dr.Cells(0).Value.ToString())
-        dic.Add(cl_rootData.e_calcdData.c_新規顧客数.ToString(), dr.Cells(6).Value.ToString())
-        dic.Add(cl_rootData.e_calcdData.c_1注文の利益.ToString(), dr.Cells(16).Value.ToString())
-        dic.Add(cl_rootData.e_calcdData.c_年月.ToString(), dr.Cells(2).Value.ToString())
-        dic.Add(cl_rootData.e_calcdData.c_売上見込.ToString(), dr.Cells(14).Value.ToString())
-        dic.Add(cl_rootData.e_calcdData.c_利益率.ToString(), dr.Cells(12).Value.ToString())
-        dic.Add(cl_rootData.e_calcdData.c_モールコード.ToString(), storeId)
-        dic.Add(cl_rootData.e_calcdData.c_離脱者数.ToString(), dr.Cells(7).Value.ToString())
-        dic.Add(cl_rootData.e_calcdData.c_リピーターと判断しない時間間隔.ToString(), nm_repSpan.Value.ToString())
-        dic.Add(cl_rootData.e_calcdData.c_離脱者と判断する時間間隔.ToString(), nm_reidatuSpan.Value.ToString())
+            ' Keys are the column names from e_calcdData, and each is paired with the grid cell that
+            ' holds its value.
+            Dim dic As New Dictionary(Of String, String)
+            dic.Add(cl_rootData.e_calcdData.c_リピータの平均購入回数.ToString(), dr.Cells(5).Value.ToString())
+            dic.Add(cl_rootData.e_calcdData.c_リピータの購入回数.ToString(), dr.Cells(1).Value.ToString())
+            dic.Add(cl_rootData.e_calcdData.c_リピータ人数.ToString(), dr.Cells(4).Value.ToString())
+            dic.Add(cl_rootData.e_calcdData.c_リピータからの売上.ToString(), dr.Cells(9).Value.ToString())
+            dic.Add(cl_rootData.e_calcdData.c_リピーターの客単価.ToString(), dr.Cells(11).Value.ToString())
+            dic.Add(cl_rootData.e_calcdData.c_リピータを見込んだ利益.ToString(), dr.Cells(15).Value.ToString())
+            dic.Add(cl_rootData.e_calcdData.c_リピート率.ToString(), dr.Cells(3).Value.ToString())
+            dic.Add(cl_rootData.e_calcdData.c_新規顧客からの売上.ToString(), dr.Cells(8).Value.ToString())
+            dic.Add(cl_rootData.e_calcdData.c_新規客がリピータになった時の売上見込.ToString(), dr.Cells(13).Value.ToString())
+            dic.Add(cl_rootData.e_calcdData.c_新規客の客単価.ToString(), dr.Cells(10).Value.ToString())
+            dic.Add(cl_rootData.e_calcdData.c_新規顧客の購入回数.ToString(), dr.Cells(0).Value.ToString())
+            dic.Add(cl_rootData.e_calcdData.c_新規顧客数.ToString(), dr.Cells(6).Value.ToString())
+            dic.Add(cl_rootData.e_calcdData.c_1注文の利益.ToString(), dr.Cells(16).Value.ToString())
+            dic.Add(cl_rootData.e_calcdData.c_年月.ToString(), dr.Cells(2).Value.ToString())
+            dic.Add(cl_rootData.e_calcdData.c_売上見込.ToString(), dr.Cells(14).Value.ToString())
+            dic.Add(cl_rootData.e_calcdData.c_利益率.ToString(), dr.Cells(12).Value.ToString())
+            dic.Add(cl_rootData.e_calcdData.c_モールコード.ToString(), storeId)
+            dic.Add(cl_rootData.e_calcdData.c_離脱者数.ToString(), dr.Cells(7).Value.ToString())
+            dic.Add(cl_rootData.e_calcdData.c_リピーターと判断しない時間間隔.ToString(), nm_repSpan.Value.ToString())
+            dic.Add(cl_rootData.e_calcdData.c_離脱者と判断する時間間隔.ToString(), nm_reidatuSpan.Value.ToString())
 
-        sqlVar.addNewRow(cl_rootData.e_localDbTables.t_計算済みデータ.ToString(), cl_rootData.e_calcdData.c_計算済みデータコード.ToString(), lordatix.hs_var.cnvDicToD2(dic, True, True), 1)
-        sqlVar.Dispose()
+            sqlVar.addNewRow(cl_rootData.e_localDbTables.t_計算済みデータ.ToString(), cl_rootData.e_calcdData.c_計算済みデータコード.ToString(), lordatix.hs_var.cnvDicToD2(dic, True, True), 1)
+        Finally
+            sqlVar.Dispose()
+        End Try
 
     End Sub
 
