@@ -20,11 +20,15 @@ Public Class f_login
         
         If cb_isSaveLogin.Checked = True Then
             My.Settings.loginID = tb_mailAdrr.Text
+        ElseIf cb_isKeepLogin.Checked = False Then
+            My.Settings.loginID = ""
         End If
 
         If cb_isKeepLogin.Checked = True Then
             My.Settings.loginID = tb_mailAdrr.Text
             My.Settings.pass = tb_pass.Text
+        Else
+            My.Settings.pass = ""
         End If
 
         My.Settings.Save()
@@ -54,12 +58,14 @@ Public Class f_login
 
         Dim dbsvLink As New hs_mySql_ins_var(My.Settings.CONSTRING_REMDB)
 
-        If _cli_authServerOper.logIn(Me.tb_mailAdrr.Text, Me.tb_pass.Text, dbsvLink) = False Then
-            MsgBox("ログインID(メールアドレス)または、パスワードが違います")
-            Exit Sub
-        End If
-
-        dbsvLink.Dispose()
+        Try
+            If _cli_authServerOper.logIn(Me.tb_mailAdrr.Text, Me.tb_pass.Text, dbsvLink) = False Then
+                MsgBox("ログインID(メールアドレス)または、パスワードが違います")
+                Exit Sub
+            End If
+        Finally
+            dbsvLink.Dispose()
+        End Try
         Me.Close()
     End Sub
 
