@@ -28,6 +28,13 @@ Public Class f_service
         cli_mailClient.getOrderMailAnaly(False, Nothing)
     End Sub
 
+    Private Sub bgw_resvMail_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgw_resvMail.RunWorkerCompleted
+        ' Runs on the UI thread once DoWork has finished.
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message)
+        End If
+    End Sub
+
     Private Sub service_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles service.MouseDoubleClick
         f_main.Show()
         f_main.Focus()
