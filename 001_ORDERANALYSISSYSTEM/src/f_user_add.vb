@@ -60,84 +60,87 @@ Public Class f_user_add
         Dim tmp_userMasDic_ins As Dictionary(Of String, String)
         Dim tmp_userMasDic_upd As Dictionary(Of String, String)
         Dim tmp_userMasD2 As String(,)
-        If Not isOk(tmp_sqlClient) Then
-            Exit Sub
-        End If
+        Try
+            If Not isOk(tmp_sqlClient) Then
+                Exit Sub
+            End If
 
-        If _isNew Then
-            'e_userMasCol
-            tmp_userMasDic_ins = New Dictionary(Of String, String)
-            tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_adrr.ToString, tb_jyusyo1.Text)
-            tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_adrr2.ToString, tb_jyusyo2.Text)
-            tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_copoName.ToString, tb_houjinmei.Text)
-            tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_delFlag.ToString, "false")
-            tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_enabFlag.ToString, "false")
-            tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_mailAdrr.ToString, tb_mail.Text)
-            tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_pass.ToString, tb_pass.Text)
-            tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_satffName.ToString, tb_name.Text)
-            tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_satffNameRpi.ToString, tb_hurigana.Text)
-            tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_tel.ToString, tb_tel.Text)
-            tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_zipCode.ToString, tb_zipCode.Text)
+            If _isNew Then
+                'e_userMasCol
+                tmp_userMasDic_ins = New Dictionary(Of String, String)
+                tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_adrr.ToString, tb_jyusyo1.Text)
+                tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_adrr2.ToString, tb_jyusyo2.Text)
+                tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_copoName.ToString, tb_houjinmei.Text)
+                tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_delFlag.ToString, "false")
+                tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_enabFlag.ToString, "false")
+                tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_mailAdrr.ToString, tb_mail.Text)
+                tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_pass.ToString, tb_pass.Text)
+                tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_satffName.ToString, tb_name.Text)
+                tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_satffNameRpi.ToString, tb_hurigana.Text)
+                tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_tel.ToString, tb_tel.Text)
+                tmp_userMasDic_ins.Add(cl_rootData.e_userMasCol.c_zipCode.ToString, tb_zipCode.Text)
 
-            If _cli_authServerOper.addUser(tmp_userMasDic_ins, tmp_sqlClient) Then
-                MsgBox("登録が正常に完了しました。" & vbCrLf &
-                       "ECアドバイザーへようこそ。" & vbCrLf & vbCrLf &
-                       "ご使用前にメールアドレスの認証が必要です。" & vbCrLf &
-                       "録頂いたメールアドレスに、メールアドレス認証の案内を送信致しましたので" & vbCrLf &
-                       "案内に記載されている手順に従って認証して下さい。" & vbCrLf & vbCrLf &
-                       "10分以上経過してメールが届かない場合は、お問い合わせ下さい。")
-                _isNewUser = True
-                tmp_adcAdReturnVal = True
+                If _cli_authServerOper.addUser(tmp_userMasDic_ins, tmp_sqlClient) Then
+                    MsgBox("登録が正常に完了しました。" & vbCrLf &
+                           "ECアドバイザーへようこそ。" & vbCrLf & vbCrLf &
+                           "ご使用前にメールアドレスの認証が必要です。" & vbCrLf &
+                           "録頂いたメールアドレスに、メールアドレス認証の案内を送信致しましたので" & vbCrLf &
+                           "案内に記載されている手順に従って認証して下さい。" & vbCrLf & vbCrLf &
+                           "10分以上経過してメールが届かない場合は、お問い合わせ下さい。")
+                    _isNewUser = True
+                    tmp_adcAdReturnVal = True
+                Else
+                    MsgBox("登録に失敗しました。" & vbCrLf & vbCrLf &
+                           "時間をおいて再度登録操作を行なって下さい。")
+                End If
             Else
-                MsgBox("登録に失敗しました。" & vbCrLf & vbCrLf &
-                       "時間をおいて再度登録操作を行なって下さい。")
-            End If
-        Else
-            tmp_userMasDic_upd = New Dictionary(Of String, String)
-            If tb_name.Text <> _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_satffName.ToString()) Then
-                tmp_userMasDic_upd.Item(cl_rootData.e_userMasCol.c_satffName.ToString) = tb_name.Text
-            End If
-            If tb_hurigana.Text <> _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_satffNameRpi.ToString()) Then
-                tmp_userMasDic_upd.Item(cl_rootData.e_userMasCol.c_satffNameRpi.ToString) = tb_hurigana.Text
-            End If
+                tmp_userMasDic_upd = New Dictionary(Of String, String)
+                If tb_name.Text <> _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_satffName.ToString()) Then
+                    tmp_userMasDic_upd.Item(cl_rootData.e_userMasCol.c_satffName.ToString) = tb_name.Text
+                End If
+                If tb_hurigana.Text <> _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_satffNameRpi.ToString()) Then
+                    tmp_userMasDic_upd.Item(cl_rootData.e_userMasCol.c_satffNameRpi.ToString) = tb_hurigana.Text
+                End If
 
-            If tb_houjinmei.Text <> _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_copoName.ToString()) Then
-                tmp_userMasDic_upd.Item(cl_rootData.e_userMasCol.c_copoName.ToString) = tb_houjinmei.Text
-            End If
-            If tb_zipCode.Text <> _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_zipCode.ToString()) Then
-                tmp_userMasDic_upd.Item(cl_rootData.e_userMasCol.c_zipCode.ToString) = tb_zipCode.Text
-            End If
+                If tb_houjinmei.Text <> _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_copoName.ToString()) Then
+                    tmp_userMasDic_upd.Item(cl_rootData.e_userMasCol.c_copoName.ToString) = tb_houjinmei.Text
+                End If
+                If tb_zipCode.Text <> _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_zipCode.ToString()) Then
+                    tmp_userMasDic_upd.Item(cl_rootData.e_userMasCol.c_zipCode.ToString) = tb_zipCode.Text
+                End If
 
-            If tb_jyusyo1.Text <> _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_adrr.ToString()) Then
-                tmp_userMasDic_upd.Item(cl_rootData.e_userMasCol.c_adrr.ToString) = tb_jyusyo1.Text
-            End If
-            If tb_jyusyo2.Text <> _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_adrr2.ToString()) Then
-                tmp_userMasDic_upd.Item(cl_rootData.e_userMasCol.c_adrr2.ToString) = tb_jyusyo2.Text
-            End If
+                If tb_jyusyo1.Text <> _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_adrr.ToString()) Then
+                    tmp_userMasDic_upd.Item(cl_rootData.e_userMasCol.c_adrr.ToString) = tb_jyusyo1.Text
+                End If
+                If tb_jyusyo2.Text <> _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_adrr2.ToString()) Then
+                    tmp_userMasDic_upd.Item(cl_rootData.e_userMasCol.c_adrr2.ToString) = tb_jyusyo2.Text
+                End If
 
-            If tb_tel.Text <> _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_tel.ToString()) Then
-                tmp_userMasDic_upd.Item(cl_rootData.e_userMasCol.c_tel.ToString) = tb_tel.Text
-            End If
-            If tb_mail.Text <> _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_mailAdrr.ToString()) Then
-                tmp_userMasDic_upd.Item(cl_rootData.e_userMasCol.c_mailAdrr.ToString) = tb_mail.Text
-            End If
-            If tb_pass.Text <> _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_pass.ToString()) Then
-                tmp_userMasDic_upd.Item(cl_rootData.e_userMasCol.c_pass.ToString) = tb_pass.Text
-            End If
+                If tb_tel.Text <> _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_tel.ToString()) Then
+                    tmp_userMasDic_upd.Item(cl_rootData.e_userMasCol.c_tel.ToString) = tb_tel.Text
+                End If
+                If tb_mail.Text <> _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_mailAdrr.ToString()) Then
+                    tmp_userMasDic_upd.Item(cl_rootData.e_userMasCol.c_mailAdrr.ToString) = tb_mail.Text
+                End If
+                If tb_pass.Text <> _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_pass.ToString()) Then
+                    tmp_userMasDic_upd.Item(cl_rootData.e_userMasCol.c_pass.ToString) = tb_pass.Text
+                End If
 
 
-            tmp_sqlClient.upDateRow(cl_rootData.e_remDbTables.t_userMas.ToString,
-                                    cl_rootData.e_userMasCol.c_userCode.ToString,
-                                    _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_userCode.ToString()),
-                                    lordatix.hs_var.cnvDicToD2(tmp_userMasDic_upd, False, False))
-            tmp_userMasD2 = tmp_sqlClient.sql_dr_return(cl_rootData.e_remDbTables.t_userMas.ToString,
-                                                        System.Enum.GetNames(GetType(cl_rootData.e_userMasCol)),
-                                                        "c_userCode=" & _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_userCode.ToString))
-            _rootData.rp_userMasData = lordatix.hs_var.cnvOneRowD2ToDic(tmp_userMasD2, GetType(cl_rootData.e_userMasCol))
-            MsgBox("ユーザー情報の変更が完了しました。")
-        End If
+                tmp_sqlClient.upDateRow(cl_rootData.e_remDbTables.t_userMas.ToString,
+                                        cl_rootData.e_userMasCol.c_userCode.ToString,
+                                        _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_userCode.ToString()),
+                                        lordatix.hs_var.cnvDicToD2(tmp_userMasDic_upd, False, False))
+                tmp_userMasD2 = tmp_sqlClient.sql_dr_return(cl_rootData.e_remDbTables.t_userMas.ToString,
+                                                            System.Enum.GetNames(GetType(cl_rootData.e_userMasCol)),
+                                                            "c_userCode=" & _rootData.rp_userMasData(cl_rootData.e_userMasCol.c_userCode.ToString))
+                _rootData.rp_userMasData = lordatix.hs_var.cnvOneRowD2ToDic(tmp_userMasD2, GetType(cl_rootData.e_userMasCol))
+                MsgBox("ユーザー情報の変更が完了しました。")
+            End If
 
-        tmp_sqlClient.Dispose()
+        Finally
+            tmp_sqlClient.Dispose()
+        End Try
         If tmp_adcAdReturnVal Then
             Me.Close()
         End If
