@@ -174,6 +174,10 @@ Public Class hs_day
                         strHdName = "建国記念の日"
                     Case 12  '建国記念の振替
                         If intWeek = 1 Then strHdName = "振替休日"
+                    Case 23  '天皇誕生日
+                        If intYear >= 2020 Then strHdName = "天皇誕生日"
+                    Case 24  '天皇誕生日の振替
+                        If intYear >= 2020 And intWeek = DayOfWeek.Monday Then strHdName = "振替休日"
                 End Select
             Case 3                 '3月
                 '春分の日を出す
@@ -305,9 +309,9 @@ Public Class hs_day
             Case 12                '12月
                 Select Case intDay
                     Case 23  '平成天皇誕生日
-                        strHdName = "天皇誕生日"
+                        If intYear < 2019 Then strHdName = "天皇誕生日"
                     Case 24  '平成天皇誕生日の振替
-                        If intWeek = DayOfWeek.Monday Then strHdName = "振替休日"
+                        If intYear < 2019 And intWeek = DayOfWeek.Monday Then strHdName = "振替休日"
                 End Select
 
 
