@@ -23,6 +23,7 @@ Public Class hs_loding1
         ' until thread_abort stops the thread. Each frame is set, held about one second by Sleep,
         ' then painted, so the three frames cycle every three seconds.
         Do
+            Application.DoEvents()
             Select Case cn
                 Case 0
                     l_disp.Text = "処理中 .."
@@ -121,6 +122,8 @@ Public MustInherit Class hs_in_in_disp
             g.FillRectangle(Brush,
                 Source.GetBounds(GraphicsUnit.Pixel))
         End If
+        Brush.Dispose()
+        g.Dispose()
         '終了
         Return Result
     End Function
