@@ -219,9 +219,9 @@ Public Class hs_window_sentaku
     ''' chosen pair, or Nothing when closed with Escape.
     ''' </summary>
     Public Shared Function d2sentaku(ByVal val(,) As String, Optional ByVal maxRow As Integer = 0, Optional ByVal enptyHyde As Boolean = True, Optional ByVal widthUserPluth As Integer = 0) As String(,)
-        ' 0 means "no limit given". Otherwise the value becomes the last row index, e.g.
-        ' maxRow 4 becomes 3 and caps the height at 4 rows.
-        If maxRow <> 0 Then maxRow = maxRow - 1
+        ' 0 means "no limit given" and becomes -1. Otherwise the value becomes the last row
+        ' index, e.g. maxRow 4 becomes 3 and caps the height at 4 rows.
+        If maxRow <> 0 Then maxRow = maxRow - 1 Else maxRow = -1
         Dim dg As New sentakuTow_dg
         With dg
             .ReadOnly = True
@@ -268,7 +268,7 @@ Public Class hs_window_sentaku
             oneDt.Cells(1).Value = val(1, i)
             DtAddSotowList.Add(oneDt)
             ' The longest text is chosen by character count, not by its drawn width.
-            If GitsuM.Length < val(1, i).Length Then GitsuM = val(1, i)
+            If GitsuM.Length < Len(val(1, i)) Then GitsuM = val(1, i)
         Next
         ' The 10 pixels added leave room beyond the measured text of the widest entry.
         dg.Columns(1).Width = TextRenderer.MeasureText(GitsuM, Column1.DefaultCellStyle.Font, dg.Columns(1).CellTemplate.Size).Width + 10
@@ -279,7 +279,7 @@ Public Class hs_window_sentaku
         Dim leng As Integer = (val.GetUpperBound(1) + 1) * dg.RowTemplate.Height
         ' Without a limit, or with a limit above 16 rows, the list shows at most 6 rows. For
         ' example, 20 entries show 6 rows and scroll.
-        If maxRow = 0 OrElse maxRow > 15 Then
+        If maxRow = -1 OrElse maxRow > 15 Then
             If leng > 6 * dg.RowTemplate.Height Then leng = 6 * dg.RowTemplate.Height
         Else
             If leng > (maxRow + 1) * dg.RowTemplate.Height Then leng = (maxRow + 1) * dg.RowTemplate.Height
@@ -306,7 +306,7 @@ Public Class hs_window_sentaku
     ''' Returns the chosen text, or "" when closed with Escape.
     ''' </summary>
     Public Shared Function d1sentaku(ByVal val() As String, Optional ByVal maxRow As Integer = 0, Optional ByVal enptyHyde As Boolean = True, Optional ByVal widthUserPluth As Integer = 0) As String
-        If maxRow <> 0 Then maxRow = maxRow - 1
+        If maxRow <> 0 Then maxRow = maxRow - 1 Else maxRow = -1
         Dim dg As New sentaku_dg
         With dg
             .ReadOnly = True
@@ -340,7 +340,7 @@ Public Class hs_window_sentaku
             oneDt.Height = dg.RowTemplate.Height
             oneDt.Cells(0).Value = v_string
             DtAddSotowList.Add(oneDt)
-            If GitsuM.Length < v_string.Length Then GitsuM = v_string
+            If GitsuM.Length < Len(v_string) Then GitsuM = v_string
         Next
 
 
@@ -350,7 +350,7 @@ Public Class hs_window_sentaku
         Dim sen As New sentaku_from
         ' As in d2sentaku, every element counts toward the height, even skipped empty ones.
         Dim leng As Integer = (val.GetUpperBound(0) + 1) * dg.RowTemplate.Height
-        If maxRow = 0 OrElse maxRow > 15 Then
+        If maxRow = -1 OrElse maxRow > 15 Then
             If leng > 6 * dg.RowTemplate.Height Then leng = 6 * dg.RowTemplate.Height
         Else
             If leng > (maxRow + 1) * dg.RowTemplate.Height Then leng = (maxRow + 1) * dg.RowTemplate.Height
