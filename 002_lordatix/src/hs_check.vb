@@ -73,7 +73,7 @@ Public Class hs_check
         Dim dc As System.Data.DataColumn = dt.Columns(fildname)
         ' Code page 932 is Shift_JIS, so MaxLength is compared in bytes, not characters.
         Dim byteCount As Integer = System.Text.Encoding.GetEncoding(932).GetByteCount(value)
-        If byteCount > dc.MaxLength Then
+        If dc.MaxLength >= 0 AndAlso byteCount > dc.MaxLength Then
             Return False
         End If
         Return True
