@@ -143,10 +143,9 @@ Public Class hs_comparison
     ''' d
     ''' </summary>
     Public Shared Function h_d_kakunin(ByVal d As DateTime, ByVal h_d() As DateTime) As DateTime
-        Dim one_hd As DateTime
         d = Format(d, "d")
-        For Each one_hd In h_d
-            one_hd = Format(one_hd, "d")
+        For i As Integer = 0 To UBound(h_d)
+            h_d(i) = Format(h_d(i), "d")
         Next
         ' Sorts the caller's array in place.
         System.Array.Sort(h_d) ''昇順にソート
@@ -175,9 +174,8 @@ Public Class hs_comparison
         Dim day_no As Integer = 0
         Dim date_m As Date = Format(min_d, "d")
         max_d = Format(max_d, "d")
-        Dim one_hd As Date
-        For Each one_hd In h_d
-            one_hd = Format(one_hd, "d")
+        For i As Integer = 0 To UBound(h_d)
+            h_d(i) = Format(h_d(i), "d")
         Next
         System.Array.Sort(h_d) ''昇順にソート
         Do Until date_m > max_d
@@ -294,7 +292,7 @@ Public Class hs_comparison
         For Each h As DateTime In hd
             day = d(1)
             Do While day <= d(2)
-                If h = day Then
+                If h = day AndAlso (swich = 0 OrElse WeekdayName(Weekday(day), True) <> "日") Then
                     day_c -= 1
                 End If
                 day = DateAdd(DateInterval.Day, 1, day)
@@ -330,6 +328,7 @@ Public Class hs_comparison
         val = Format(val, "d")
         For Each one In arry
             one = Format(one, "d")
+            If one = val Then Return True
         Next
         For Each one In arry
             If one = val Then Return True
