@@ -195,19 +195,19 @@ Public Class hs_contorol
     ''' </summary>
     Sub grid_hiduke_2(ByRef dg As DataGridView, ByVal d As Date, ByVal start_col_int As Integer, ByVal end_col_int As Integer) 'データグリッドに上段日付を入れる
         ' This labels start_col_int even when end_col_int is below it and the loop never runs.
-        dg.Columns(start_col_int).HeaderText = Format(d, "M/dd") & "(" & WeekdayName(Weekday(d, FirstDayOfWeek.Sunday), True, FirstDayOfWeek.System) & ")"
+        dg.Columns(start_col_int).HeaderText = Format(d, "M/dd") & "(" & WeekdayName(Weekday(d, FirstDayOfWeek.Sunday), True, FirstDayOfWeek.Sunday) & ")"
 
         ' The red colour depends on the system weekday name being "日", so it appears only where
         ' the system culture yields that abbreviation.
-        If WeekdayName(Weekday(d, FirstDayOfWeek.Sunday), True, FirstDayOfWeek.System) = "日" Then
+        If WeekdayName(Weekday(d, FirstDayOfWeek.Sunday), True, FirstDayOfWeek.Sunday) = "日" Then
             dg.Columns(start_col_int).HeaderCell.Style.ForeColor = Color.Maroon
         Else
             dg.Columns(start_col_int).HeaderCell.Style.ForeColor = Color.Black
         End If
 
         For i As Integer = start_col_int To end_col_int
-            dg.Columns(i).HeaderText = Format(DateAdd("d", i - start_col_int, d), "M/dd") & "(" & WeekdayName(Weekday(DateAdd("d", i - start_col_int, d), FirstDayOfWeek.Sunday), True, FirstDayOfWeek.System) & ")"
-            If WeekdayName(Weekday(DateAdd("d", i - start_col_int, d), FirstDayOfWeek.Sunday), True, FirstDayOfWeek.System) = "日" Then
+            dg.Columns(i).HeaderText = Format(DateAdd("d", i - start_col_int, d), "M/dd") & "(" & WeekdayName(Weekday(DateAdd("d", i - start_col_int, d), FirstDayOfWeek.Sunday), True, FirstDayOfWeek.Sunday) & ")"
+            If WeekdayName(Weekday(DateAdd("d", i - start_col_int, d), FirstDayOfWeek.Sunday), True, FirstDayOfWeek.Sunday) = "日" Then
                 dg.Columns(i).HeaderCell.Style.ForeColor = Color.Maroon
             Else
                 dg.Columns(i).HeaderCell.Style.ForeColor = Color.Black
@@ -220,16 +220,16 @@ Public Class hs_contorol
     ''' Same as grid_hiduke_2, but date and weekday sit on two header lines and Sundays use DarkRed.
     ''' </summary>
     Sub grid_hiduke(ByVal dg As DataGridView, ByVal d As Date, ByVal start_col_int As Integer, ByVal end_col_int As Integer) 'データグリッドに上段日付を入れる
-        dg.Columns(start_col_int).HeaderText = Format(d, "M/dd") & vbNewLine & WeekdayName(Weekday(d, FirstDayOfWeek.Sunday), True, FirstDayOfWeek.System)
-        If WeekdayName(Weekday(d, FirstDayOfWeek.Sunday), True, FirstDayOfWeek.System) = "日" Then
+        dg.Columns(start_col_int).HeaderText = Format(d, "M/dd") & vbNewLine & WeekdayName(Weekday(d, FirstDayOfWeek.Sunday), True, FirstDayOfWeek.Sunday)
+        If WeekdayName(Weekday(d, FirstDayOfWeek.Sunday), True, FirstDayOfWeek.Sunday) = "日" Then
             dg.Columns(start_col_int).HeaderCell.Style.ForeColor = Color.DarkRed
         Else
             dg.Columns(start_col_int).HeaderCell.Style.ForeColor = Color.Black
         End If
 
         For i As Integer = start_col_int To end_col_int
-            dg.Columns(i).HeaderText = Format(DateAdd("d", i - start_col_int, d), "M/dd") & vbNewLine & WeekdayName(Weekday(DateAdd("d", i - start_col_int, d), FirstDayOfWeek.Sunday), True, FirstDayOfWeek.System)
-            If WeekdayName(Weekday(DateAdd("d", i - start_col_int, d), FirstDayOfWeek.Sunday), True, FirstDayOfWeek.System) = "日" Then
+            dg.Columns(i).HeaderText = Format(DateAdd("d", i - start_col_int, d), "M/dd") & vbNewLine & WeekdayName(Weekday(DateAdd("d", i - start_col_int, d), FirstDayOfWeek.Sunday), True, FirstDayOfWeek.Sunday)
+            If WeekdayName(Weekday(DateAdd("d", i - start_col_int, d), FirstDayOfWeek.Sunday), True, FirstDayOfWeek.Sunday) = "日" Then
                 dg.Columns(i).HeaderCell.Style.ForeColor = Color.DarkRed
             Else
                 dg.Columns(i).HeaderCell.Style.ForeColor = Color.Black
@@ -313,9 +313,8 @@ Public Class hs_contorol
         Dim ii As Integer = 0
         Dim iii As Integer = 0
 
-        ' The root is appended, while the loop uses Nodes.Item(0). Children land under this root
-        ' only when the tree started empty.
-        tree.Nodes.Add("0", one)
+        ' The root goes to position 0, so Nodes.Item(0) in the loop always reaches it.
+        tree.Nodes.Insert(0, "0", one)
 
         Dim twoItem As TreeNode
         For ii = 0 To tow.GetUpperBound(0)
