@@ -31,7 +31,7 @@ Public Class hs_ftp
 
             ' The anonymous flag replaces whatever id and pass were passed in.
             If anonymas Then
-                id = "anonymas"
+                id = "anonymous"
                 pass = "anonymas@"
             End If
 
@@ -72,9 +72,9 @@ Public Class hs_ftp
 
 
             Dim localfile As New System.IO.FileInfo(file)
-            ' AbsolutePath is the escaped form of the path, so a space in the name arrives as
-            ' %20.
-            Dim ftpURL As String = uriObj.AbsolutePath
+            ' AbsolutePath is the escaped form of the path, so it is unescaped to get the
+            ' real name.
+            Dim ftpURL As String = System.Uri.UnescapeDataString(uriObj.AbsolutePath)
 
             fileLog = New TKFP.IO.FileInfo(ftpDir.FtpClient, ftpURL)
 
@@ -115,7 +115,7 @@ Public Class hs_ftp
             Return True
 
         Catch ex As Exception
-
+            closeClient(ftpClient)
             Return False
         End Try
 
@@ -172,7 +172,13 @@ Public Class hs_ftp
         Dim st As New System.IO.StreamReader(ftpResponse.GetResponseStream)
 
         '改行後で区切り配列に格納
-        Dim hyoiji As String = st.ReadToEnd
+        Dim hyoiji As String = ""
+        Try
+            hyoiji = st.ReadToEnd
+        Finally
+            st.Close()
+            ftpResponse.Close()
+        End Try
         ' Lines are split on CRLF only. A listing that uses bare LF stays as one string.
         Dim hyoiji_dir() As String = Strings.Split(hyoiji, vbCrLf)
 
@@ -237,7 +243,13 @@ Public Class hs_ftp
         Dim ftpResponse As FtpWebResponse = ftpRequest.GetResponse()
         Dim st As System.IO.StreamReader = New System.IO.StreamReader(ftpResponse.GetResponseStream)
 
-        Dim pass1 As String = st.ReadToEnd
+        Dim pass1 As String = ""
+        Try
+            pass1 = st.ReadToEnd
+        Finally
+            st.Close()
+            ftpResponse.Close()
+        End Try
         Dim pass2() As String = Split(pass1, vbCrLf)
 
 
@@ -309,7 +321,7 @@ Public Class hs_ftp
         Try
 
             If anonymas Then
-                id = "anonymas"
+                id = "anonymous"
                 pass = "anonymas@"
             End If
 
@@ -375,6 +387,7 @@ Public Class hs_ftp
             Return Split(temp, ",")
 
         Catch ex As Exception
+            closeClient(ftpClient)
             Return Nothing
         End Try
     End Function
@@ -393,7 +406,7 @@ Public Class hs_ftp
         Try
 
             If anonymas Then
-                id = "anonymas"
+                id = "anonymous"
                 pass = "anonymas@"
             End If
 
@@ -471,5 +484,13 @@ Public Class hs_ftp
 
         Return temp2
     End Function
+
+    Private Shared Sub closeClient(ByVal c As FtpClient)
+        If c Is Nothing Then Return
+        Try
+            c.Close()
+        Catch
+        End Try
+    End Sub
 
 End Class
