@@ -33,21 +33,25 @@ Public Class hs_getGloTime
             System.Net.Sockets.SocketType.Dgram,
             System.Net.Sockets.ProtocolType.Udp)
 
-        'NTPインターネット標準時サーバを取得
-        soc.Connect(ipEnd)
-        '分散がなければ
-        If soc.Connected = False Then '接続に失敗した時
-            getStr = _
-                "Unable　to　connect　to　host"
-            DoSocketNTPTime = getStr
-            Exit Function
-        End If
+        Dim getTime As Integer
+        Try
+            'NTPインターネット標準時サーバを取得
+            soc.Connect(ipEnd)
+            '分散がなければ
+            If soc.Connected = False Then '接続に失敗した時
+                getStr = _
+                    "Unable　to　connect　to　host"
+                DoSocketNTPTime = getStr
+                Exit Function
+            End If
 
-        '受信
-        soc.Send(data)
-        ' Receive blocks until a reply arrives, because no timeout is set on the socket.
-        Dim getTime As Integer = soc.Receive(data2)
-        soc.Close()
+            '受信
+            soc.Send(data)
+            ' Receive blocks until a reply arrives, because no timeout is set on the socket.
+            getTime = soc.Receive(data2)
+        Finally
+            soc.Close()
+        End Try
         getStr = "Default　HTML　page　on　" +
             ntpServer + ":" + vbCrLf
         getStr += enc.GetString(data2, 0, getTime)
