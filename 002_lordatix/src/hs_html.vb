@@ -10,7 +10,7 @@ Public Class hs_html
         ' inputString.
         Dim str As String = inputString.Replace(ControlChars.Cr, "").Replace(ControlChars.Lf, "")
         'パターンを指定（background-image）
-        Dim pattern As String = "background-image:\surl[(](?:(?<quot>[""'])(?<url>.*?)\k<quot>|(?<url>[^\s>]+))[)]( |;)"
+        Dim pattern As String = "background-image:\s*url[(](?:(?<quot>[""'])(?<url>.*?)\k<quot>|(?<url>[^\s>]+))[)]( |;)"
 
         'Regexオブジェクトの作成
         r = New Regex(pattern, RegexOptions.IgnoreCase Or RegexOptions.Compiled)
@@ -71,7 +71,7 @@ Public Class hs_html
     ''' those named is removed.
     ''' </summary>
     Shared Function dalTagsFromTable(ByVal sorce As String, ByVal tagTable As String(), Optional isTableDel As Boolean = True) As String
-        Dim h As Hashtable = getTags(sorce)
+        Dim h As Hashtable = getTagsKeepCrLf(sorce)
         Dim tagStr As String = ""
         Dim tagEnd As String = ""
         Dim delList As List(Of String) = New List(Of String)
@@ -123,6 +123,13 @@ Public Class hs_html
 
         Return sorce
     End Function
+    Private Shared Function getTagsKeepCrLf(ByVal inputString As String) As Hashtable
+        Dim h As Hashtable = New Hashtable
+        For Each m As Match In Regex.Matches(inputString, "<(""[^""]*""|'[^']*'|[^'"">])*>", RegexOptions.IgnoreCase)
+            h.Item(CStr(m.Index)) = m
+        Next
+        Return h
+    End Function
     Shared Function getTags(ByVal inputString As String) As Hashtable
         '正規表現オブジェクトの作成
         Dim r As System.Text.RegularExpressions.Regex
@@ -155,7 +162,7 @@ Public Class hs_html
         Dim r As System.Text.RegularExpressions.Regex
         Dim str As String = inputString
         ' An unquoted value runs to the next whitespace.
-        Dim pattern As String = "href\s*=\s*(?:""(?<1>[^""]*)""|(?<1>\S+))"
+        Dim pattern As String = "href\s*=\s*(?:""(?<1>[^""]*)""|'(?<1>[^']*)'|(?<1>\S+))"
 
         r = New System.Text.RegularExpressions.Regex( _
                                pattern, _
@@ -189,19 +196,21 @@ Public Class hs_html
         wrq.Proxy = Nothing
         wrq.UserAgent = "Mozilla/4.0 (compatible; MSIE 6.0; Windows XP)"
         'URLにアクセスする
-        Dim wres As WebResponse = wrq.GetResponse()
-        'ResponseStreamを取得
-        Dim resStream As System.IO.Stream = wres.GetResponseStream()
-        Dim html As String
-        ' The body is decoded with encString whatever charset the response declares.
-        Dim sr As New System.IO.StreamReader(resStream, myEncoding)
-        'すべてを読み取る
-        html = sr.ReadToEnd()
-        sr.Close()
+        Using wres As WebResponse = wrq.GetResponse()
+            'ResponseStreamを取得
+            Dim resStream As System.IO.Stream = wres.GetResponseStream()
+            Dim html As String
+            ' The body is decoded with encString whatever charset the response declares.
+            Using sr As New System.IO.StreamReader(resStream, myEncoding)
+                'すべてを読み取る
+                html = sr.ReadToEnd()
+                sr.Close()
+            End Using
 
-        resStream.Close()
+            resStream.Close()
 
-        Return html
+            Return html
+        End Using
     End Function
     '文字コードを自動で判別し、ページを取得し、文字列で返す
     Shared Function getHtmlSouce(ByVal url As String, Optional ByVal isAutoEnc As Boolean = True) As String
@@ -227,13 +236,13 @@ Public Class hs_html
             sr.Close()
 
             resStream.Close()
-            If hs_regx.isMaches(html, "charset=(?<cs>.*?)(;|""|\z)", _
+            If hs_regx.isMaches(html, "charset=[""']?(?<cs>.*?)(;|[""']|\z)", _
                                RegexOptions.IgnoreCase Or _
                                RegexOptions.Compiled Or _
                                RegexOptions.Singleline) Then
                 ' The lazy match stops at the first ; or quote. In content="text/html;
                 ' charset=Shift_JIS" it yields Shift_JIS.
-                Dim enc As String = hs_regx.maches_GroupName(html, "charset=(?<cs>.*?)(;|""|\z)", "cs", _
+                Dim enc As String = hs_regx.maches_GroupName(html, "charset=[""']?(?<cs>.*?)(;|[""']|\z)", "cs", _
                                       RegexOptions.IgnoreCase Or _
                                       RegexOptions.Compiled Or _
                                       RegexOptions.Singleline)
@@ -267,10 +276,11 @@ Public Class hs_html
         If sorce Like "*" & kaisi & "*" & syuuryou & "*" Then
             Dim kaisi_start As Integer = 1
             If kijyun <> "" Then kaisi_start = InStr(sorce, kijyun)
+            If kaisi_start = 0 Then Return val
             Dim kaisi_start_REAL As Integer = InStr(kaisi_start, sorce, kaisi)
             Dim kaisi_end As Integer = InStr(kaisi_start_REAL + Len(kaisi), sorce, syuuryou)
 
-            val = Mid(sorce, kaisi_start_REAL + Len(kaisi), kaisi_end - kaisi_start_REAL - Len(kaisi))
+            If kaisi_start_REAL > 0 AndAlso kaisi_end > 0 Then val = Mid(sorce, kaisi_start_REAL + Len(kaisi), kaisi_end - kaisi_start_REAL - Len(kaisi))
         End If
         Return val
     End Function
@@ -285,17 +295,19 @@ Public Class hs_html
             Dim kaisi_start As Integer = 1
             If kijyun <> "" Then
                 kaisi_start = InStr(sorce, kijyun)
+                If kaisi_start = 0 Then Return val
 
                 For count As Integer = 1 To jyun - 1
                     ' The + 1 moves past the current occurrence so that the next one is found.
                     kaisi_start = InStr(kaisi_start + 1, sorce, kijyun)
+                    If kaisi_start = 0 Then Return val
                 Next
 
             End If
             Dim kaisi_start_REAL As Integer = InStr(kaisi_start, sorce, kaisi)
             Dim kaisi_end As Integer = InStr(kaisi_start_REAL + Len(kaisi), sorce, syuuryou)
 
-            val = Mid(sorce, kaisi_start_REAL + Len(kaisi), kaisi_end - kaisi_start_REAL - Len(kaisi))
+            If kaisi_start_REAL > 0 AndAlso kaisi_end > 0 Then val = Mid(sorce, kaisi_start_REAL + Len(kaisi), kaisi_end - kaisi_start_REAL - Len(kaisi))
         End If
         Return val
     End Function
