@@ -26,6 +26,8 @@ Public Class hs_img
             Next
         Next x
 
+        orignImg.Dispose()
+        patImg.Dispose()
         If (p2 / p1) * 100 >= wariaiPasent Then
             Return True
         Else
@@ -57,7 +59,9 @@ Public Class hs_img
             Next
         Next x
 
-        Dim napuasent As Integer = (p2 / p1) * 100
+        orignImg.Dispose()
+        patImg.Dispose()
+        Dim napuasent As Integer = If(p1 = 0, 0, (p2 / p1) * 100)
         Return napuasent
     End Function
 
