@@ -20,7 +20,7 @@ Public Class hs_mail
 
         Try
             Dim msg As New MailMessage(From, sendTo)
-            msg.IsBodyHtml = True
+            msg.IsBodyHtml = False
             msg.Body = textBody
             msg.Subject = Subject
 
@@ -41,7 +41,7 @@ Public Class hs_mail
 
             client.EnableSsl = False
             client.Timeout = 60000
-            client.SendAsync(msg, Nothing)
+            client.Send(msg)
             rslt = 0
         Catch ex As Exception
             rslt = -1
@@ -74,7 +74,7 @@ Public Class hs_mail
 
             client.EnableSsl = False
             client.Timeout = 60000
-            client.SendAsync(msg, Nothing)
+            client.Send(msg)
             rslt = 0
         Catch ex As Exception
             rslt = -1
