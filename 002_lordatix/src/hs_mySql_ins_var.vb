@@ -99,23 +99,29 @@ Public Class hs_mySql_ins_var
             cm.Connection = cn
             cm.CommandText = sql_cd
             dtr = cm.ExecuteReader()
-            If dtr.HasRows = True Then
-                ReDim sql_sum_group(1, int_cnt - 1)
-                While dtr.Read() = True
-                    For z_cnt = 0 To dtr.FieldCount - 1
-                        If dtr(z_cnt) IsNot DBNull.Value Then
-                            sql_sum_group.SetValue(CStr(dtr(z_cnt)), z_cnt, a_cnt)
-                        Else
-                            sql_sum_group.SetValue("", z_cnt, a_cnt)
-                        End If
-                        If z_cnt = 0 Then
-                            ht(CStr(dtr(z_cnt))) = int_h2
-                            int_h2 = int_h2 + 1
-                        End If
-                    Next
-                    a_cnt = a_cnt + 1
-                End While
-            End If
+            Try
+                If dtr.HasRows = True Then
+                    ReDim sql_sum_group(1, int_cnt - 1)
+                    While dtr.Read() = True
+                        ' COUNT(DISTINCT) leaves out a NULL group, which GROUP BY still returns.
+                        If a_cnt > sql_sum_group.GetUpperBound(1) Then ReDim Preserve sql_sum_group(1, a_cnt)
+                        For z_cnt = 0 To dtr.FieldCount - 1
+                            If dtr(z_cnt) IsNot DBNull.Value Then
+                                sql_sum_group.SetValue(CStr(dtr(z_cnt)), z_cnt, a_cnt)
+                            Else
+                                sql_sum_group.SetValue("", z_cnt, a_cnt)
+                            End If
+                            If z_cnt = 0 Then
+                                ht(Convert.ToString(dtr(z_cnt))) = int_h2
+                                int_h2 = int_h2 + 1
+                            End If
+                        Next
+                        a_cnt = a_cnt + 1
+                    End While
+                End If
+            Finally
+                dtr.Close()
+            End Try
         End Using
         dtr.Close()
     End Function
@@ -617,12 +623,13 @@ Public Class hs_mySql_ins_var
         Using cm As New MySqlCommand()
             '----列一覧取得------------------------------------
             Dim sql_cd As String
-            sql_cd = "SELECT * FROM syscolumns WHERE id = object_id('" & tableNamePa & "')"
+            sql_cd = "SELECT COLUMN_NAME FROM information_schema.COLUMNS WHERE TABLE_SCHEMA = DATABASE() AND TABLE_NAME = @tableName ORDER BY ORDINAL_POSITION"
 
             val_cols = ""
             val_cols2 = ""
             cm.Connection = cn
             cm.CommandText = sql_cd
+            cm.Parameters.AddWithValue("@tableName", tableNamePa)
             dtr = cm.ExecuteReader()
             If dtr.HasRows = True Then
                 While dtr.Read() = True
@@ -644,15 +651,16 @@ Public Class hs_mySql_ins_var
             Dim drKey As String
             For Each drKey In copyKey
                 code = getMaxCode(tableNamePa, keyColNamePa)
-                cm.CommandText = "INSERT INTO " & tableNamePa & " SELECT " & Replace(val_cols, keyColNamePa, "'" & code & "'") & " FROM " & tableNamePa & " WHERE " & keyColNamePa & "=@drKey"
+                cm.CommandText = "INSERT INTO " & tableNamePa & " SELECT " & hs_sql.replaceColName(val_cols, keyColNamePa, "'" & code & "'") & " FROM " & tableNamePa & " WHERE " & keyColNamePa & "=@drKey"
                 cm.Parameters.Clear()
                 cm.Parameters.AddWithValue("@drKey", If(drKey, ""))
                 cm.ExecuteNonQuery()
                 ht(drKey) = CStr(code)
             Next
             Dim de2 As DictionaryEntry
-            sql_cd = "SELECT * FROM syscolumns WHERE id = object_id('" & tableNameCh & "')"
             cm.CommandText = sql_cd
+            cm.Parameters.Clear()
+            cm.Parameters.AddWithValue("@tableName", tableNameCh)
             dtr = cm.ExecuteReader()
             If dtr.HasRows = True Then
                 While dtr.Read() = True
@@ -665,9 +673,11 @@ Public Class hs_mySql_ins_var
             End If
             dtr.Close()
 
-            For Each de2 In colNameOkikaeHt
-                val_cols2 = Replace(val_cols2, de2.Key, de2.Value)
-            Next
+            If IsNothing(colNameOkikaeHt) = False Then
+                For Each de2 In colNameOkikaeHt
+                    val_cols2 = Replace(val_cols2, de2.Key, de2.Value)
+                Next
+            End If
             Dim de As DictionaryEntry
             Dim chKeyHt As Hashtable
             Dim ins_cd As String
@@ -677,8 +687,8 @@ Public Class hs_mySql_ins_var
                 For Each chKey In chKeyHt.Keys
                     code = getMaxCode(tableNameCh, keyColNameCh)
                     ins_cd = ""
-                    ins_cd = Replace(val_cols2, keyColNameCh, "'" & code & "'")
-                    ins_cd = Replace(ins_cd, jointColName, "'" & de.Value & "'")
+                    ins_cd = hs_sql.replaceColName(val_cols2, keyColNameCh, "'" & code & "'")
+                    ins_cd = hs_sql.replaceColName(ins_cd, jointColName, "'" & de.Value & "'")
                     cm.CommandText = "INSERT INTO " & tableNameCh & " SELECT " & ins_cd & " FROM " & tableNameCh & " WHERE " & keyColNameCh & "=@chKey"
                     cm.Parameters.Clear()
                     cm.Parameters.AddWithValue("@chKey", If(chKey, ""))
@@ -703,11 +713,12 @@ Public Class hs_mySql_ins_var
         Using cm As New MySqlCommand()
             '----列一覧取得------------------------------------
             Dim sql_cd As String
-            sql_cd = "SELECT * FROM syscolumns WHERE id = object_id('" & tableName & "')"
+            sql_cd = "SELECT COLUMN_NAME FROM information_schema.COLUMNS WHERE TABLE_SCHEMA = DATABASE() AND TABLE_NAME = @tableName ORDER BY ORDINAL_POSITION"
 
             val_cols = ""
             cm.Connection = cn
             cm.CommandText = sql_cd
+            cm.Parameters.AddWithValue("@tableName", tableName)
             dtr = cm.ExecuteReader()
             If dtr.HasRows = True Then
                 While dtr.Read() = True
@@ -728,7 +739,7 @@ Public Class hs_mySql_ins_var
             '-----------------------------------------
             For Each drKey As String In copyKey
                 code = getMaxCode(tableName, keyColName)
-                cm.CommandText = "INSERT INTO " & tableName & " SELECT " & Replace(val_cols, keyColName, "'" & code & "'") & " FROM " & tableName & " WHERE " & keyColName & "=@drKey"
+                cm.CommandText = "INSERT INTO " & tableName & " SELECT " & hs_sql.replaceColName(val_cols, keyColName, "'" & code & "'") & " FROM " & tableName & " WHERE " & keyColName & "=@drKey"
                 cm.Parameters.Clear()
                 cm.Parameters.AddWithValue("@drKey", If(drKey, ""))
                 cm.ExecuteNonQuery()
@@ -855,7 +866,7 @@ Public Class hs_mySql_ins_var
                             sql_dr_return_with_ht.SetValue("", z_cnt, a_cnt)
                         End If
                         If z_cnt = htKeyCodeIndex Then
-                            ht(CStr(dtr(z_cnt))) = int_h2
+                            ht(Convert.ToString(dtr(z_cnt))) = int_h2
                             int_h2 = int_h2 + 1
                         End If
                     Next
