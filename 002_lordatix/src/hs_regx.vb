@@ -46,7 +46,7 @@ Public Class hs_regx
             For i = 0 To mc.Groups.Count - 1
                 ' Group 0 is the whole match, and a group starting at the same offset overwrites
                 ' it. "(a)b" on "ab" leaves key "0" holding "a", not "ab".
-                retnD(mc.Groups(i).Index) = mc.Groups(i).Value
+                If mc.Groups(i).Success Then retnD(mc.Groups(i).Index) = mc.Groups(i).Value
             Next
             mc = mc.NextMatch
         End While
@@ -80,7 +80,7 @@ Public Class hs_regx
 
             ' Keyed by the group's own start offset, so the whole match is not stored and only the
             ' named group's text is kept.
-            retnD(mc.Groups(grouupName).Index) = mc.Groups(grouupName).Value
+            If mc.Groups(grouupName).Success Then retnD(mc.Groups(grouupName).Index) = mc.Groups(grouupName).Value
             mc = mc.NextMatch
         End While
         Return retnD
