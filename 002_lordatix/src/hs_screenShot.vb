@@ -31,7 +31,9 @@ Public Class hs_screenShot
         Dim res() As String
         For Each wkStr In c
             res = Split(wkStr, ",", 2)
-            _ReadedData(res(0)) = res(1)
+            If res.Length >= 2 Then
+                _ReadedData(res(0)) = res(1)
+            End If
         Next
         Me.GetAllControls(_cont)
 
