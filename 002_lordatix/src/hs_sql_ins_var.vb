@@ -190,27 +190,33 @@ Public Class hs_sql_ins_var
             cmd_db.Connection = cn
             cmd_db.CommandText = selectStr
             dr = cmd_db.ExecuteReader
-            If dr.HasRows Then
-                ReDim win_str(1, i - 1)
-                While dr.Read
-                    For i3 = 0 To dr.FieldCount - 1
-                        If dr.Item(i3) IsNot DBNull.Value Then
-                            win_str(i3, i2) = dr.Item(i3)
-                        Else
-                            win_str(i3, i2) = ""
-                        End If
+            Try
+                If dr.HasRows Then
+                    ReDim win_str(1, i - 1)
+                    While dr.Read
+                        ' COUNT(DISTINCT) leaves out a NULL group, which GROUP BY still returns.
+                        If i2 > win_str.GetUpperBound(1) Then ReDim Preserve win_str(1, i2)
+                        For i3 = 0 To dr.FieldCount - 1
+                            If dr.Item(i3) IsNot DBNull.Value Then
+                                win_str(i3, i2) = dr.Item(i3)
+                            Else
+                                win_str(i3, i2) = ""
+                            End If
 
-                        If i3 = 0 Then
-                            ht(CStr(dr.Item(i3))) = i4
-                            i4 += 1
-                        End If
-                    Next
-                    i2 += 1
-                End While
-            Else
-                '該当データがなかった場合'
+                            If i3 = 0 Then
+                                ht(win_str(i3, i2)) = i4
+                                i4 += 1
+                            End If
+                        Next
+                        i2 += 1
+                    End While
+                Else
+                    '該当データがなかった場合'
 
-            End If
+                End If
+            Finally
+                dr.Close()
+            End Try
         End Using
         dr.Close()
 
@@ -810,8 +816,12 @@ Public Class hs_sql_ins_var
 
                     Catch ex As SqlClient.SqlException
 
-                        If (ex.ErrorCode = -2146232060) Then
+                        ' 2627 is a duplicate key: another row took keyVal after getMaxCode, so the
+                        ' insert is tried again with the next code.
+                        If ex.Number = 2627 Then
                             isCont = False
+                        Else
+                            Throw
                         End If
 
                     End Try
@@ -868,11 +878,11 @@ Public Class hs_sql_ins_var
         If jyouken <> "" Then
             sql += " WHERE " & jyouken
             If isNULLIgnore = True Then
-                sql += " and (NOT (c_注文日時 IS NULL)) AND (NOT (c_注文日時 = '1900/01/01 0:00:00'))"
+                sql += " and (NOT (" & keyColName & " IS NULL)) AND (NOT (" & keyColName & " = '1900/01/01 0:00:00'))"
             End If
         Else
             If isNULLIgnore = True Then
-                sql += " WHERE (NOT (c_注文日時 IS NULL)) AND (NOT (c_注文日時 = '1900/01/01 0:00:00'))"
+                sql += " WHERE (NOT (" & keyColName & " IS NULL)) AND (NOT (" & keyColName & " = '1900/01/01 0:00:00'))"
 
             End If
 
@@ -1084,9 +1094,11 @@ Public Class hs_sql_ins_var
 
             dr2.Close()
 
-            For Each col_name_hs As DictionaryEntry In colNameOkikaeHt
-                colNameStrCh = Replace(colNameStrCh, col_name_hs.Key, col_name_hs.Value)
-            Next
+            If Not IsNothing(colNameOkikaeHt) Then
+                For Each col_name_hs As DictionaryEntry In colNameOkikaeHt
+                    colNameStrCh = Replace(colNameStrCh, col_name_hs.Key, col_name_hs.Value)
+                Next
+            End If
 
             For Each strKey As DictionaryEntry In ht
 
@@ -1096,8 +1108,8 @@ Public Class hs_sql_ins_var
                 For Each sukey As String In w_ht_map.Keys
                     newKeyCode = getMaxCode(tableNameCh, keyColNameCh)
                     sql = ""
-                    sql = Replace(colNameStrCh, keyColNameCh, "'" & newKeyCode & "'")
-                    sql = Replace(sql, jointColName, "'" & strKey.Value & "'")
+                    sql = hs_sql.replaceColName(colNameStrCh, keyColNameCh, "'" & newKeyCode & "'")
+                    sql = hs_sql.replaceColName(sql, jointColName, "'" & strKey.Value & "'")
                     cmd_db.CommandText = "INSERT INTO " & tableNameCh & " SELECT " & sql & " FROM " & tableNameCh & " WHERE " & keyColNameCh & "=@copyKey"
                     cmd_db.Parameters.Clear()
                     cmd_db.Parameters.AddWithValue("@copyKey", If(sukey, ""))
@@ -1147,7 +1159,7 @@ Public Class hs_sql_ins_var
             End If
             For Each strKey As String In copyKey
                 newKeyCode = getMaxCode(tableName, keyColName)
-                cmd_db.CommandText = "INSERT INTO " & tableName & " SELECT " & Replace(colNameStr, keyColName, "'" & newKeyCode & "'") & " FROM " & tableName & " WHERE " & keyColName & "=@copyKey"
+                cmd_db.CommandText = "INSERT INTO " & tableName & " SELECT " & hs_sql.replaceColName(colNameStr, keyColName, "'" & newKeyCode & "'") & " FROM " & tableName & " WHERE " & keyColName & "=@copyKey"
                 cmd_db.Parameters.Clear()
                 cmd_db.Parameters.AddWithValue("@copyKey", If(strKey, ""))
                 cmd_db.ExecuteNonQuery()
@@ -1169,13 +1181,17 @@ Public Class hs_sql_ins_var
             cmd_db.Connection = cn
             cmd_db.CommandText = sql
             dr = cmd_db.ExecuteReader
+            Try
 
-            If dr.HasRows = False Then
-                Return ""
-            End If
-            dr.Read()
+                If dr.HasRows = False Then
+                    Return ""
+                End If
+                dr.Read()
 
-            Return dr.GetString(0)
+                Return dr.GetString(0)
+            Finally
+                dr.Close()
+            End Try
 
         End Using
     End Function
@@ -1220,7 +1236,7 @@ Public Class hs_sql_ins_var
 
 
             seve_sql = seve_sql & "[" & dr.Table.Columns(i).ColumnName & "]='" _
-                & dr.Item(dr.Table.Columns(i).ColumnName)
+                & hs_sql.getSqlString(dr.Item(dr.Table.Columns(i).ColumnName) & "")
             If i = dr.Table.Columns.Count - 1 Then
                 seve_sql += "'"
             Else
@@ -1229,7 +1245,7 @@ Public Class hs_sql_ins_var
 
         Next
 
-        seve_sql = seve_sql & " WHERE " & dr.Table.Columns(0).ColumnName & "=" & dr.Item(0)
+        seve_sql = seve_sql & " WHERE " & dr.Table.Columns(0).ColumnName & "='" & hs_sql.getSqlString(dr.Item(0) & "") & "'"
 
 
         Return seve_sql
