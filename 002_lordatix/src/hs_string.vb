@@ -187,14 +187,14 @@ Public Class hs_string
         ' wildcards. When the test fails the result is "取得失敗".
         If sorce Like "*" & kaisi & "*" & syuuryou & "*" Then
             Dim kaisi_start As Integer = 1
-            ' kijyun must occur in sorce; a start position of 0 makes the following InStr throw.
             If kijyun <> "" Then kaisi_start = InStr(sorce, kijyun)
+            If kaisi_start = 0 Then Return val
             Dim kaisi_start_REAL As Integer = InStr(kaisi_start, sorce, kaisi)
             Dim kaisi_end As Integer = InStr(kaisi_start_REAL + Len(kaisi), sorce, syuuryou)
 
             ' For "x<b>hi</b>" with "<b>" and "</b>", the start is 2 and the end is 7. The length
             ' is 7 - 2 - 3 = 2, giving "hi".
-            val = Mid(sorce, kaisi_start_REAL + Len(kaisi), kaisi_end - kaisi_start_REAL - Len(kaisi))
+            If kaisi_start_REAL > 0 AndAlso kaisi_end > 0 Then val = Mid(sorce, kaisi_start_REAL + Len(kaisi), kaisi_end - kaisi_start_REAL - Len(kaisi))
         End If
         Return val
     End Function
