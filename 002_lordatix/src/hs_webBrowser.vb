@@ -24,6 +24,7 @@ Partial Public Class hs_webBrowser
         If (e.Url = Me.Url) Then
             Me.done = True
         End If
+        MyBase.OnDocumentCompleted(e)
 
     End Sub
     ' 新しいウィンドウがない許可しないイベント　erアイ動きチェック
