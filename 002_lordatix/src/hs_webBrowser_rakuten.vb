@@ -6,6 +6,9 @@ Public Class hs_webBrowser_rakuten
     ''楽天ｒページ移動完了するかフラグ
     Public _isComp As Boolean = False
 
+    ''確認ページのボタンを押したかフラグ
+    Private _rms4Clicked As Boolean = False
+
     Public Sub New()
         MyBase.New(10)
     End Sub
@@ -46,7 +49,7 @@ Public Class hs_webBrowser_rakuten
         loginRms4()
         '移動完了するか
         _isComp = False
-        While _isComp = False
+        While _isComp = False AndAlso _rms4Clicked
             Application.DoEvents()
         End While
 
@@ -97,6 +100,7 @@ Public Class hs_webBrowser_rakuten
 
     Private Sub loginRms4()
 
+        _rms4Clicked = False
         Dim elments As HtmlElementCollection = Me.Document.All
 
         For Each el As HtmlElement In elments
@@ -104,6 +108,7 @@ Public Class hs_webBrowser_rakuten
             ' order and case. Any change in markup means no click is made.
             If el.OuterHtml = "<INPUT value=上記を遵守していることを確認の上、RMSを利用します type=submit>" Then
                 el.InvokeMember("click")
+                _rms4Clicked = True
             End If
         Next
 
@@ -114,8 +119,9 @@ Public Class hs_webBrowser_rakuten
     Protected Overrides Sub OnDocumentCompleted( _
         ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs)
         MyBase.OnDocumentCompleted(e)
-        ' Unlike the base class, this is not filtered by URL, so a frame finishing also counts as
-        ' the page being done.
-        _isComp = True
+        ' Only the top-level document finishing counts as the page being done; frames are ignored.
+        If e.Url = Me.Url Then
+            _isComp = True
+        End If
     End Sub
 End Class
