@@ -153,7 +153,7 @@ Public Class hs_window_HierarchyTable
                         i = True
 
                         For depth = 1 To _nowDepth
-                            If _nowDepthString.Contains(mas(depth)) = False Then
+                            If _nowDepthString(depth - 1) <> mas(depth) Then
                                 i = False
                                 Exit For
                             End If
