@@ -115,8 +115,8 @@ Public Class hs_window_progbar
     Public Sub update(ByVal val_in As Integer, ByVal text_in As String)
         Try
             If val_in > max Then val_in = max
-            progber.Value = val_in
             label.Text = text_in
+            progber.Value = val_in
             f.Update()
             progber.Update()
             label.Update()
@@ -209,8 +209,8 @@ Public Class hs_window_progbar2
     Public Sub update(ByVal val_in As Integer, ByVal text_in As String)
         Try
             If val_in > max Then val_in = max
-            progber.Value = val_in
             label.Text = text_in
+            progber.Value = val_in
             f.Update()
             progber.Update()
             label.Update()
