@@ -168,11 +168,12 @@ Public Class hs_xml
         Try
             Dim serializer As New XmlSerializer(GetType(T()))
             '書き込むファイルを開く
-            Dim writer As New FileStream(hozonFileFullPath, FileMode.Create)
-            'シリアル化し、XMLファイルに書き込む
-            serializer.Serialize(writer, obj)
-            '閉じる
-            writer.Close()
+            Using writer As New FileStream(hozonFileFullPath, FileMode.Create)
+                'シリアル化し、XMLファイルに書き込む
+                serializer.Serialize(writer, obj)
+                '閉じる
+                writer.Close()
+            End Using
         Catch ex As Exception
             Return False
         End Try
@@ -183,13 +184,14 @@ Public Class hs_xml
             Dim serializer2 As New XmlSerializer(GetType(T()))
             ' The file must already exist. Any failure, including a missing file or malformed XML,
             ' returns Nothing.
-            Dim reader As New FileStream(readFileFullPath, _
-                FileMode.Open)
+            Using reader As New FileStream(readFileFullPath, _
+                    FileMode.Open)
 
-            '逆シリアル化し、オブジェクトに格納する
-            Dim obj2 = DirectCast(serializer2.Deserialize(reader), T())
-            reader.Close()
-            Return obj2
+                '逆シリアル化し、オブジェクトに格納する
+                Dim obj2 = DirectCast(serializer2.Deserialize(reader), T())
+                reader.Close()
+                Return obj2
+            End Using
         Catch ex As Exception
             Return Nothing
         End Try
@@ -218,7 +220,7 @@ Public Class hs_xml
         ' case-sensitively.
         If sorce Like "*" & kaisi & "*" & syuuryou & "*" Then
 
-            intStrt = 1 '初期化
+            intStrt = InStr(1, sorce, kaisi) '初期化
             '開始位置取得
             For i = 1 To jyun - 1
                 intStrt = InStr(intStrt + 1, sorce, kaisi)
@@ -275,7 +277,7 @@ Public Class hs_xml
         Loop
 
         ''戻り値
-        If getValue <> "" Then
+        If allGetValue <> "" Then
             ' Splitting on "," breaks a value that itself contains a comma into separate entries.
             Return Split(allGetValue, ",")
         Else
