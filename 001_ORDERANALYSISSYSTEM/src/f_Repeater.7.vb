@@ -1,5 +1,4 @@
 Imports System.Data.SqlClient
-Imports HologramLib
 
 
 
