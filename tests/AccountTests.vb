@@ -1,7 +1,7 @@
 Imports lordatix
 Imports ORDER_ANALYSIS_SYSTEM
 
-' J3 log in / log out, J4 new account, J5 change account.
+' Log in / log out, new account, change account.
 <Collection("db")>
 Public Class AccountTests
 
@@ -31,7 +31,7 @@ Public Class AccountTests
     End Sub
 
     <Fact>
-    Public Sub J4_new_account_adds_the_user_the_mailbox_and_sends_the_confirmation()
+    Public Sub new_account_adds_the_user_the_mailbox_and_sends_the_confirmation()
         ClearAccounts()
         ClearMaildir("hanako@shop.example") : ClearMaildir("copy@mailcopy.example")
         Ui.Run(Sub(u)
@@ -78,7 +78,7 @@ Public Class AccountTests
     End Function
 
     <Fact>
-    Public Sub J4_input_checks_give_their_messages()
+    Public Sub input_checks_give_their_messages()
         ClearAccounts()
         AddUser("taken@shop.example", "pass1")
         Ui.Run(Sub(u)
@@ -113,7 +113,7 @@ Public Class AccountTests
     End Function
 
     <Fact>
-    Public Sub J3_login_and_logout()
+    Public Sub login_and_logout()
         ClearAccounts()
         AddUser("login@shop.example", "pw1234")
         ORDER_ANALYSIS_SYSTEM.My.MySettings.Default.isKeepLogin = False
@@ -156,7 +156,7 @@ Public Class AccountTests
     End Sub
 
     <Fact>
-    Public Sub J5_change_account_saves_and_rereads_the_user()
+    Public Sub change_account_saves_and_rereads_the_user()
         ClearAccounts()
         AddUser("change@shop.example", "pw1234")
         Ui.Run(Sub(u)

@@ -1,7 +1,7 @@
 Imports lordatix
 Imports ORDER_ANALYSIS_SYSTEM
 
-' J6 licence list and purchase.
+' Licence list and purchase.
 <Collection("db")>
 Public Class FuncManagTests
 
@@ -22,7 +22,7 @@ Public Class FuncManagTests
     End Sub
 
     <Fact>
-    Public Sub J6_licences_are_listed_and_a_purchase_writes_disabled_rows_and_mails()
+    Public Sub licences_are_listed_and_a_purchase_writes_disabled_rows_and_mails()
         AccountTests.ClearAccounts()
         AccountTests.AddUser("buyer@shop.example", "pw1234")
         Dim userCode = AccountTests.UserRow("buyer@shop.example")("c_userCode")

@@ -1,7 +1,7 @@
 Imports lordatix
 Imports ORDER_ANALYSIS_SYSTEM
 
-' J7 order-mail import and J8 unknown store: mails sent by SMTP to the polled mailbox, imported by
+' Order-mail import and unknown store: mails sent by SMTP to the polled mailbox, imported by
 ' the program's own background polling (f_service -> cl_mailClient -> hs_mailRes -> cl_mailAnalsys).
 <Collection("db")>
 Public Class MailImportTests
@@ -70,7 +70,7 @@ Public Class MailImportTests
     End Sub
 
     <Fact>
-    Public Sub J7_order_mails_become_orders_and_a_cancellation_flags_its_order()
+    Public Sub order_mails_become_orders_and_a_cancellation_flags_its_order()
         ClearOrders()
         UseShopAccount()
         Send(Shop, "【楽天市場】注文内容ご確認（自動配信メール）", MailBody("order.txt", "テストショップ", "100000-20240305-0000000001"))
@@ -104,7 +104,7 @@ Public Class MailImportTests
     End Sub
 
     <Fact>
-    Public Sub J7_a_mail_that_fails_parsing_is_stored_logged_and_alerted()
+    Public Sub a_mail_that_fails_parsing_is_stored_logged_and_alerted()
         ClearOrders()
         UseShopAccount()
         ' the day's file in the program's log folder (c:\ECAdviserSetting\log\ under the working folder on Mono)
@@ -127,7 +127,7 @@ Public Class MailImportTests
     End Sub
 
     <Fact>
-    Public Sub J8_an_unknown_store_is_added_renamed_or_recorded_as_failed()
+    Public Sub an_unknown_store_is_added_renamed_or_recorded_as_failed()
         ClearOrders()
         UseShopAccount()
         ' the alert of a failed mail has its own test
@@ -171,7 +171,7 @@ Public Class MailImportTests
     End Sub
 
     <Fact>
-    Public Sub J7_the_hosted_mailbox_of_a_logged_in_user_is_polled()
+    Public Sub the_hosted_mailbox_of_a_logged_in_user_is_polled()
         ClearOrders()
         AccountTests.ClearAccounts()
         AccountTests.AddUser("hosted@shop.example", "pw1234")

@@ -1,7 +1,7 @@
 Imports lordatix
 Imports ORDER_ANALYSIS_SYSTEM
 
-' J1 start-up, J2 log viewer, J13 data management, J14 error report, J15 hide and show: the main
+' Start-up, log viewer, data management, error report, hide and show: the main
 ' window as the program starts it (f_main's default instance).
 <Collection("db")>
 Public Class MainTests
@@ -19,7 +19,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub J1_startup_patches_a_fresh_local_db_and_reads_master_data()
+    Public Sub startup_patches_a_fresh_local_db_and_reads_master_data()
         Try : Local("DROP TABLE t_計算済みデータ") : Catch : End Try
         Try : Local("ALTER TABLE t_注文情報 DROP COLUMN c_キャンセルフラグ, DROP COLUMN c_キャリア") : Catch : End Try
         ORDER_ANALYSIS_SYSTEM.My.MySettings.Default.dbPachVer = 0
@@ -36,7 +36,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub J1_a_clock_an_hour_off_the_time_server_ends_the_program()
+    Public Sub a_clock_an_hour_off_the_time_server_ends_the_program()
         ' the test's own time server on another loopback address, an hour ahead of this machine
         Using ntp As New Net.Sockets.UdpClient(New Net.IPEndPoint(Net.IPAddress.Parse("127.0.0.2"), 123))
             Dim answer = Threading.Tasks.Task.Run(Sub()
@@ -74,7 +74,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub J2_log_viewer_shows_the_days_log_from_its_folder()
+    Public Sub log_viewer_shows_the_days_log_from_its_folder()
         ' xdg-open hands a folder to $BROWSER when no file manager is there: it leaves a mark in it
         Environment.SetEnvironmentVariable("BROWSER", "touch %s/opened")
         Ui.Run(Sub(u)
@@ -102,7 +102,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub J13_data_management_lists_and_deletes_failed_mails()
+    Public Sub data_management_lists_and_deletes_failed_mails()
         Local("DELETE FROM t_取得失敗メール情報")
         Local("INSERT INTO t_取得失敗メール情報 ( c_取得失敗メールコード,c_注文情報コード,c_受信日時,c_送信元,c_タイトル,c_本文,c_失敗理由 ) values ( '1','-1','2024/03/05 10:00:00','shop@example.jp','注文1','本文','店舗名取得失敗' )")
         Local("INSERT INTO t_取得失敗メール情報 ( c_取得失敗メールコード,c_注文情報コード,c_受信日時,c_送信元,c_タイトル,c_本文,c_失敗理由 ) values ( '2','-1','2024/03/06 10:00:00','shop@example.jp','注文2','本文','商品部分取得失敗' )")
@@ -127,7 +127,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub J14_error_report_is_mailed_only_when_sent()
+    Public Sub error_report_is_mailed_only_when_sent()
         ClearMaildir("recipient@mail.example")
         Ui.Run(Sub(u)
                    u.Handlers("f_errDialog") = Sub(f) DirectCast(f, f_errDialog).bt_nonSend.PerformClick()
@@ -148,7 +148,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub J15_minimise_hides_the_tray_window_shows_again_and_close_ends_the_polling_and_the_program()
+    Public Sub minimise_hides_the_tray_window_shows_again_and_close_ends_the_polling_and_the_program()
         MailImportTests.ClearOrders()
         MailImportTests.UseShopAccount()
         Ui.Run(Sub(u)

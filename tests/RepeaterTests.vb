@@ -1,7 +1,7 @@
 Imports lordatix
 Imports ORDER_ANALYSIS_SYSTEM
 
-' J10 single period, J11 by month/week/day with the chart, J12 basic monthly analysis: the
+' Single period, by month/week/day with the chart, basic monthly analysis: the
 ' repeat-analysis screen in trial mode (no active licence) on a small set of orders:
 '   A: 2024-01-10 10:00, 2024-01-10 11:00 (inside the 3-hour span: not a repeat), 2024-02-15 (repeat)
 '   B: 2024-01-20, 2024-03-05 (repeat)      C: 2024-02-01, 2024-02-20 (cancelled)      D: 2024-03-10
@@ -46,7 +46,7 @@ Public Class RepeaterTests
     End Sub
 
     <Fact>
-    Public Sub J10_single_period_figures_and_estimate_rows()
+    Public Sub single_period_figures_and_estimate_rows()
         MakeOrders()
         Ui.Run(Sub(u)
                    Dim r = OpenRepeater(u)
@@ -86,7 +86,7 @@ Public Class RepeaterTests
     End Sub
 
     <Fact>
-    Public Sub J10_without_a_store_the_analysis_asks_for_one()
+    Public Sub without_a_store_the_analysis_asks_for_one()
         MailImportTests.ClearOrders()
         Local("DELETE FROM t_モールマスタ")
         Ui.Run(Sub(u)
@@ -100,7 +100,7 @@ Public Class RepeaterTests
     End Sub
 
     <Fact>
-    Public Sub J11_monthly_rows_and_chart()
+    Public Sub monthly_rows_and_chart()
         MakeOrders()
         Ui.Run(Sub(u)
                    Dim r = OpenRepeater(u)
@@ -117,7 +117,7 @@ Public Class RepeaterTests
     End Sub
 
     <Fact>
-    Public Sub J11_a_long_day_range_is_adjusted_and_the_step_buttons_move_it()
+    Public Sub a_long_day_range_is_adjusted_and_the_step_buttons_move_it()
         MakeOrders()
         Ui.Run(Sub(u)
                    Dim r = OpenRepeater(u)
@@ -147,7 +147,7 @@ Public Class RepeaterTests
     End Sub
 
     <Fact>
-    Public Sub J12_basic_monthly_analysis_recalculates_an_edited_margin_and_saves_nothing_in_trial_mode()
+    Public Sub basic_monthly_analysis_recalculates_an_edited_margin_and_saves_nothing_in_trial_mode()
         MakeOrders()
         Ui.Run(Sub(u)
                    Dim r = OpenRepeater(u)
@@ -178,7 +178,7 @@ Public Class RepeaterTests
     End Sub
 
     <Fact>
-    Public Sub J12_an_order_hours_after_a_repeat_order_is_a_repeat_purchase()
+    Public Sub an_order_hours_after_a_repeat_order_is_a_repeat_purchase()
         ' A's fourth order, two hours after the repeat order of 2024-02-15, goes with that order
         MakeOrders()
         Local("INSERT INTO t_注文情報 ( c_注文情報コード,c_モールコード,c_注文者コード,c_受注番号,c_注文日時,c_支払方法,c_キャンセルフラグ,c_キャリア ) values ( '9','0','1','R-9','2024/02/15 12:00:00','銀行振込','false','0' )")
@@ -195,7 +195,7 @@ Public Class RepeaterTests
     End Sub
 
     <Fact>
-    Public Sub J12_clearing_saved_results_deletes_only_the_stores_rows()
+    Public Sub clearing_saved_results_deletes_only_the_stores_rows()
         MakeOrders()
         Local("INSERT INTO t_計算済みデータ ( c_計算済みデータコード,c_モールコード,c_年月 ) values ( '1','0','2024年1月' )")
         Local("INSERT INTO t_計算済みデータ ( c_計算済みデータコード,c_モールコード,c_年月 ) values ( '2','9','2024年1月' )")

@@ -1,12 +1,12 @@
 Imports lordatix
 Imports ORDER_ANALYSIS_SYSTEM
 
-' J9 the settings screen.
+' The settings screen.
 <Collection("db")>
 Public Class SettingTests
 
     <Fact>
-    Public Sub J9_stores_and_the_receiving_account_are_edited_and_saved()
+    Public Sub stores_and_the_receiving_account_are_edited_and_saved()
         MailImportTests.ClearOrders()
         Local("INSERT INTO t_モールマスタ ( c_モールコード,c_モール管理名,c_店舗名,c_モール種類コード,c_削除フラグ ) values ( '1','旧店舗管理名','旧店舗','1','true' )")
         ClearMaildir(MailImportTests.Shop)
