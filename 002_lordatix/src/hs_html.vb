@@ -71,7 +71,7 @@ Public Class hs_html
     ''' those named is removed.
     ''' </summary>
     Shared Function dalTagsFromTable(ByVal sorce As String, ByVal tagTable As String(), Optional isTableDel As Boolean = True) As String
-        Dim h As Hashtable = getTagsKeepCrLf(sorce)
+        Dim h As Hashtable = getTags(sorce, True)
         Dim tagStr As String = ""
         Dim tagEnd As String = ""
         Dim delList As List(Of String) = New List(Of String)
@@ -123,18 +123,11 @@ Public Class hs_html
 
         Return sorce
     End Function
-    Private Shared Function getTagsKeepCrLf(ByVal inputString As String) As Hashtable
-        Dim h As Hashtable = New Hashtable
-        For Each m As Match In Regex.Matches(inputString, "<(""[^""]*""|'[^']*'|[^'"">])*>", RegexOptions.IgnoreCase)
-            h.Item(CStr(m.Index)) = m
-        Next
-        Return h
-    End Function
-    Shared Function getTags(ByVal inputString As String) As Hashtable
+    Shared Function getTags(ByVal inputString As String, Optional ByVal keepCrLf As Boolean = False) As Hashtable
         '正規表現オブジェクトの作成
         Dim r As System.Text.RegularExpressions.Regex
-        ' Positions refer to the text with CR and LF removed.
-        Dim str As String = inputString.Replace(ControlChars.Cr, "").Replace(ControlChars.Lf, "")
+        ' Unless keepCrLf is set, positions refer to the text with CR and LF removed.
+        Dim str As String = If(keepCrLf, inputString, inputString.Replace(ControlChars.Cr, "").Replace(ControlChars.Lf, ""))
         'htmlタグ全般取得
         Dim pattern As String = "<(""[^""]*""|'[^']*'|[^'"">])*>"
 
