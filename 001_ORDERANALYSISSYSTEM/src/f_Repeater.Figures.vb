@@ -81,7 +81,6 @@ Partial Public Class f_Repeater
 
                     If orderCount_After <> 0 Then
                         orderCount = orderCount - orderCount_After
-                        isRep = (orderCount <= 1)
                     End If
                 End If
 
