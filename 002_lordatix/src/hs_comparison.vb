@@ -330,9 +330,6 @@ Public Class hs_comparison
             one = Format(one, "d")
             If one = val Then Return True
         Next
-        For Each one In arry
-            If one = val Then Return True
-        Next
         Return False
     End Function
     ''' <summary>

@@ -123,7 +123,6 @@ Public Class hs_mySql_ins_var
                 dtr.Close()
             End Try
         End Using
-        dtr.Close()
     End Function
 
     Public Function sql_dr_return_with_oreder(ByVal table_name As String, _

@@ -218,7 +218,6 @@ Public Class hs_sql_ins_var
                 dr.Close()
             End Try
         End Using
-        dr.Close()
 
 
         Return win_str
