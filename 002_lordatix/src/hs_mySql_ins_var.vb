@@ -3,6 +3,8 @@ Public Class hs_mySql_ins_var
     Implements IDisposable
 
     Dim cn As New MySqlConnection
+    ' the table's column names in order, for the row copies; @tableName is the table
+    Private Const columnNamesSql As String = "SELECT COLUMN_NAME FROM information_schema.COLUMNS WHERE TABLE_SCHEMA = DATABASE() AND TABLE_NAME = @tableName ORDER BY ORDINAL_POSITION"
     Dim _cns As String
     Dim _connectFlag As Boolean
 
@@ -622,7 +624,7 @@ Public Class hs_mySql_ins_var
         Using cm As New MySqlCommand()
             '----列一覧取得------------------------------------
             Dim sql_cd As String
-            sql_cd = "SELECT COLUMN_NAME FROM information_schema.COLUMNS WHERE TABLE_SCHEMA = DATABASE() AND TABLE_NAME = @tableName ORDER BY ORDINAL_POSITION"
+            sql_cd = columnNamesSql
 
             val_cols = ""
             val_cols2 = ""
@@ -712,7 +714,7 @@ Public Class hs_mySql_ins_var
         Using cm As New MySqlCommand()
             '----列一覧取得------------------------------------
             Dim sql_cd As String
-            sql_cd = "SELECT COLUMN_NAME FROM information_schema.COLUMNS WHERE TABLE_SCHEMA = DATABASE() AND TABLE_NAME = @tableName ORDER BY ORDINAL_POSITION"
+            sql_cd = columnNamesSql
 
             val_cols = ""
             cm.Connection = cn
