@@ -138,7 +138,8 @@ Public Class AccountTests
                    Assert.False(m.bt_login.Enabled)
                    Assert.True(m.bt_logout.Enabled)
                    Assert.True(ORDER_ANALYSIS_SYSTEM.My.MySettings.Default.isKeepLogin)
-                   Assert.Equal("pw1234", ORDER_ANALYSIS_SYSTEM.My.MySettings.Default.pass)
+                   ' kept encrypted, not as typed
+                   Assert.DoesNotContain("pw1234", ORDER_ANALYSIS_SYSTEM.My.MySettings.Default.pass)
                    m.bt_logout.PerformClick()
                    Assert.Equal("ログアウトしました。", u.Messages.Last)
                    Assert.False(m.cli_rootData.rp_isLogin)

@@ -180,7 +180,7 @@ Public Class MailImportTests
             .isPrivenoMailUse = True
             .isKeepLogin = True
             .loginID = "hosted@shop.example"
-            .pass = "pw1234"
+            .pass = Convert.ToBase64String(Security.Cryptography.ProtectedData.Protect(Text.Encoding.UTF8.GetBytes("pw1234"), Nothing, Security.Cryptography.DataProtectionScope.CurrentUser))
         End With
         ' the receiving-account row must exist, as the settings screen creates it
         Local("INSERT INTO t_メールアドレスマスタ ( c_メールアドレスコード,c_受信ポート,c_受信用メールフラグ,c_削除フラグ ) values ( '0','110','true','false' )")

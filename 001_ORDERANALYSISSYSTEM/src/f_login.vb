@@ -26,7 +26,8 @@ Public Class f_login
 
         If cb_isKeepLogin.Checked = True Then
             My.Settings.loginID = tb_mailAdrr.Text
-            My.Settings.pass = tb_pass.Text
+            ' Kept encrypted for this Windows user (DPAPI); doAutoLogin in f_main decrypts it.
+            My.Settings.pass = Convert.ToBase64String(ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(tb_pass.Text), Nothing, DataProtectionScope.CurrentUser))
         Else
             My.Settings.pass = ""
         End If

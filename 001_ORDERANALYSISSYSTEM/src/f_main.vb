@@ -30,7 +30,7 @@ Public Class f_main
             ' Auto-login only when keep-login is on and both stored ID and password are non-empty;
             ' a failed login is swallowed so startup goes on.
             If My.Settings.isKeepLogin = True AndAlso My.Settings.loginID <> "" AndAlso My.Settings.pass <> "" Then
-                cli_authServerOper.logIn(My.Settings.loginID, My.Settings.pass, mySqlClient)
+                cli_authServerOper.logIn(My.Settings.loginID, System.Text.Encoding.UTF8.GetString(System.Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(My.Settings.pass), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser)), mySqlClient)
             End If
         Catch ex As Exception
 
