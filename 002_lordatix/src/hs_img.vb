@@ -96,7 +96,10 @@ Public Class hs_img
 
         Using wc As New WebClient()
             Using stream As System.IO.Stream = wc.OpenRead(imageUrl)
-                Dim res As Image = Image.FromStream(stream)
+                ' The image reads its stream for as long as it lives, so it gets a copy that stays open.
+                Dim buf As New System.IO.MemoryStream()
+                stream.CopyTo(buf)
+                Dim res As Image = Image.FromStream(buf)
                 Return res
             End Using
         End Using
