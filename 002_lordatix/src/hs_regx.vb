@@ -44,9 +44,9 @@ Public Class hs_regx
         While mc.Success
             Dim i As Integer = 0
             For i = 0 To mc.Groups.Count - 1
-                ' Group 0 is the whole match, and a group starting at the same offset overwrites
-                ' it. "(a)b" on "ab" leaves key "0" holding "a", not "ab".
-                If mc.Groups(i).Success Then retnD(mc.Groups(i).Index) = mc.Groups(i).Value
+                ' Keyed by the match's offset and the group number: "(a)b" on "ab" gives "0:0" = "ab"
+                ' and "0:1" = "a".
+                If mc.Groups(i).Success Then retnD(mc.Index & ":" & i) = mc.Groups(i).Value
             Next
             mc = mc.NextMatch
         End While
