@@ -59,20 +59,20 @@ Public Class hs_dgPrint
                     xlCol = xlCol + 1
 
                     If isColorSet Then
-                        ' RGB packs the channels as an OLE color, for example (255,0,0) gives 255.
-                        ' FromOle turns that back into a Color for Excel.
-                        xlSheet.Cells(xlRow, xlCol - 1).Font.Color = System.Drawing.ColorTranslator.FromOle(RGB(_dg.Columns(colM).HeaderCell.Style.ForeColor.R, _
-                                                                                             _dg.Columns(colM).HeaderCell.Style.ForeColor.G, _
-                                                                                             _dg.Columns(colM).HeaderCell.Style.ForeColor.B))
+                        ' RGB packs the channels as the OLE color Excel takes, for example (255,0,0)
+                        ' gives 255.
+                        xlSheet.Cells(xlRow, xlCol - 1).Font.Color = RGB(_dg.Columns(colM).HeaderCell.Style.ForeColor.R, _
+                                                                         _dg.Columns(colM).HeaderCell.Style.ForeColor.G, _
+                                                                         _dg.Columns(colM).HeaderCell.Style.ForeColor.B)
 
                         ' Color.Empty has the name "0", so cells without an explicit back color keep
                         ' Excel's default fill.
                         If _dg.Columns(colM).HeaderCell.Style.BackColor.Name <> "0" Then
                             'セルの色
                             xlSheet.Cells(xlRow, xlCol - 1).Interior.Color = _
-                               System.Drawing.ColorTranslator.FromOle(RGB(_dg.Columns(colM).HeaderCell.Style.BackColor.R, _
-                                                                          _dg.Columns(colM).HeaderCell.Style.BackColor.G, _
-                                                                          _dg.Columns(colM).HeaderCell.Style.BackColor.B))
+                               RGB(_dg.Columns(colM).HeaderCell.Style.BackColor.R, _
+                                   _dg.Columns(colM).HeaderCell.Style.BackColor.G, _
+                                   _dg.Columns(colM).HeaderCell.Style.BackColor.B)
 
                         End If
                     End If
@@ -97,16 +97,16 @@ Public Class hs_dgPrint
 
 
                     If isColorSet Then
-                        xlSheet.Cells(xlRow, xlCol).Font.Color = System.Drawing.ColorTranslator.FromOle(RGB(_dg.Item(colM, rowM).Style.ForeColor.R, _
-                                                                                             _dg.Item(colM, rowM).Style.ForeColor.G, _
-                                                                                             _dg.Item(colM, rowM).Style.ForeColor.B))
+                        xlSheet.Cells(xlRow, xlCol).Font.Color = RGB(_dg.Item(colM, rowM).Style.ForeColor.R, _
+                                                                     _dg.Item(colM, rowM).Style.ForeColor.G, _
+                                                                     _dg.Item(colM, rowM).Style.ForeColor.B)
 
                         If _dg.Item(colM, rowM).Style.BackColor.Name <> "0" Then
                             'セルの色
                             xlSheet.Cells(xlRow, xlCol).Interior.Color = _
-                               System.Drawing.ColorTranslator.FromOle(RGB(_dg.Item(colM, rowM).Style.BackColor.R, _
-                                                                          _dg.Item(colM, rowM).Style.BackColor.G, _
-                                                                          _dg.Item(colM, rowM).Style.BackColor.B))
+                               RGB(_dg.Item(colM, rowM).Style.BackColor.R, _
+                                   _dg.Item(colM, rowM).Style.BackColor.G, _
+                                   _dg.Item(colM, rowM).Style.BackColor.B)
 
                         End If
 
