@@ -39,7 +39,7 @@ Public Class hs_mail
             Dim client As New SmtpClient(SmtpSer, port)
             client.Credentials = New System.Net.NetworkCredential(id, pass)
 
-            client.EnableSsl = False
+            client.EnableSsl = True
             client.Timeout = 60000
             client.Send(msg)
             rslt = 0
@@ -72,7 +72,7 @@ Public Class hs_mail
             Dim client As New SmtpClient(SmtpSer, port)
             client.Credentials = New System.Net.NetworkCredential(id, pass)
 
-            client.EnableSsl = False
+            client.EnableSsl = True
             client.Timeout = 60000
             client.Send(msg)
             rslt = 0
