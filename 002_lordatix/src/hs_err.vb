@@ -74,8 +74,9 @@ Public Class hs_err
 
 
         smtp.Auth = Kodama.Mail.Smtp.MailAuth.ESMTPAuth  ' 送信する際に認証が必要なとき設定
-        smtp.Login = "errorreport"
-        smtp.Password = "YOUR_PASSWORD"
+        ' The account is set at install in the program's .config (appSettings).
+        smtp.Login = System.Configuration.ConfigurationManager.AppSettings("errorReportLogin")
+        smtp.Password = System.Configuration.ConfigurationManager.AppSettings("errorReportPassword")
 
         ' A failure in Send is not caught here, so the thank-you message is not shown.
         smtp.Send()

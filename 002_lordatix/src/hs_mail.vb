@@ -90,8 +90,9 @@ Public Class hs_mail
         mail.Subject = Dns.GetHostName()
         mail.Body = Body
         mail.Auth = Smtp.MailAuth.yes
-        mail.Login = "mailsender"
-        mail.Password = "YOUR_PASSWORD"
+        ' The account is set at install in the program's .config (appSettings).
+        mail.Login = System.Configuration.ConfigurationManager.AppSettings("mailSenderLogin")
+        mail.Password = System.Configuration.ConfigurationManager.AppSettings("mailSenderPassword")
         mail.Port = 587
         mail.Send()
     End Sub
